@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtO2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents txtO1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents tUsageTimer As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LoadApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ofdOpenApp As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdERreset As System.Windows.Forms.Button
+    Friend WithEvents lblMsgs As System.Windows.Forms.Label
+    Friend WithEvents cmdFindCom As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents fraCI As System.Windows.Forms.GroupBox
+    Friend WithEvents chkCI2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCI1 As System.Windows.Forms.CheckBox
+    Friend WithEvents fraPW As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPWM4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPWM3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPWM2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPWM1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents mnuFaultFrame As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFactory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuComTests As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDLWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tpgFactory As System.Windows.Forms.TabPage
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents cmdUnLock As System.Windows.Forms.Button
+    Friend WithEvents txtUnlock As System.Windows.Forms.TextBox
+    Friend WithEvents fraOptionSet As System.Windows.Forms.GroupBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents txtOpt3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOpt2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOpt1 As System.Windows.Forms.TextBox
+    Friend WithEvents fraSNft As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSNft As System.Windows.Forms.TextBox
+    Friend WithEvents fraPNft As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPNft As System.Windows.Forms.TextBox
+    Friend WithEvents fraENCft As System.Windows.Forms.GroupBox
+    Friend WithEvents txtENClineFT As System.Windows.Forms.TextBox
+    Friend WithEvents fraPWMft As System.Windows.Forms.GroupBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents txtCTLft As System.Windows.Forms.TextBox
+    Friend WithEvents txtFRQft As System.Windows.Forms.TextBox
+    Friend WithEvents txtPERft As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,65 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents fraModes As System.Windows.Forms.GroupBox
+    Friend WithEvents tabMain As System.Windows.Forms.TabControl
+    Friend WithEvents tpgAccuStep As System.Windows.Forms.TabPage
+    Friend WithEvents tpgAnalog As System.Windows.Forms.TabPage
+    Friend WithEvents tpgComm As System.Windows.Forms.TabPage
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsslblBaud As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cboPort As System.Windows.Forms.ComboBox
+    Friend WithEvents tsslblComStat As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsslblPic As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fraAppSelect As System.Windows.Forms.GroupBox
+    Friend WithEvents radCFGapp As System.Windows.Forms.RadioButton
+    Friend WithEvents radASOapp As System.Windows.Forms.RadioButton
+    Friend WithEvents radASTapp As System.Windows.Forms.RadioButton
+    Friend WithEvents radASMapp As System.Windows.Forms.RadioButton
+    Friend WithEvents cmdSet As System.Windows.Forms.Button
+    Public WithEvents tDelay As System.Windows.Forms.Timer
+    Friend WithEvents ssbProgBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents lblDLstatus As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents tpgIO As System.Windows.Forms.TabPage
+    Friend WithEvents tpgMotion As System.Windows.Forms.TabPage
+    Friend WithEvents tpgMotor As System.Windows.Forms.TabPage
+    Friend WithEvents fraComm As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtPartNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtDN As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents fraContC As System.Windows.Forms.GroupBox
+    Friend WithEvents radCntCaddy As System.Windows.Forms.RadioButton
+    Friend WithEvents radCntCdis As System.Windows.Forms.RadioButton
+    Friend WithEvents radCntCenb As System.Windows.Forms.RadioButton
+    Friend WithEvents txtSerNo As System.Windows.Forms.TextBox
+    Friend WithEvents fraCheckSum As System.Windows.Forms.GroupBox
+    Friend WithEvents radCK2 As System.Windows.Forms.RadioButton
+    Friend WithEvents radCK1 As System.Windows.Forms.RadioButton
+    Friend WithEvents radCKoff As System.Windows.Forms.RadioButton
+    Friend WithEvents fraDG As System.Windows.Forms.GroupBox
+    Friend WithEvents radDGdis As System.Windows.Forms.RadioButton
+    Friend WithEvents radDGenb As System.Windows.Forms.RadioButton
+    Friend WithEvents fraEM As System.Windows.Forms.GroupBox
+    Friend WithEvents fraQD As System.Windows.Forms.GroupBox
+    Friend WithEvents fraPY As System.Windows.Forms.GroupBox
+    Friend WithEvents radQDdis As System.Windows.Forms.RadioButton
+    Friend WithEvents radQDenb As System.Windows.Forms.RadioButton
+    Friend WithEvents radPYdis As System.Windows.Forms.RadioButton
+    Friend WithEvents radPYenb As System.Windows.Forms.RadioButton
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdRecall As System.Windows.Forms.Button
+    Friend WithEvents txtBD As System.Windows.Forms.TextBox
+
+End Class
