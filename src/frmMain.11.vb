@@ -19,6 +19,23 @@ Partial Public Class frmMain
             MsgBox(ex.ToString)
         End Try
     End Sub
+    Private Sub cmdRecall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRecall.Click
+        ' Only reads: StorePrev is left to Set, so Restore Previous keeps the values from before
+        ' the last write.
+        cmdRecall.Enabled = False
+        cmdSet.Enabled = False
+        cmdSC0.Enabled = False
+        cmdSC1.Enabled = False
+        fraAppSelect.Enabled = False
+        Recall()
+        cmdRecall.Enabled = True
+        cmdSet.Enabled = True
+        cmdSC0.Enabled = True
+        fraAppSelect.Enabled = True
+        If radCFGapp.Checked Then
+            cmdSC1.Enabled = True
+        End If
+    End Sub
     Private Sub tsslblBaud_Click(sender As Object, e As EventArgs) Handles tsslblBaud.Click
         frmPreferences.ShowDialog(Me)
     End Sub

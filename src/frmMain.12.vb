@@ -45,6 +45,17 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub nupdnAS_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnAS.ValueChanged, nupdnAS.Click
+
+        txtAS.Text = Format(nupdnAS.Value, "")
+        txtAS.ForeColor = Color.Blue
+
+        iASnew = nupdnAS.Value
+        If iASnew = iAS Then
+            txtAS.ForeColor = Color.Black
+        End If
+    End Sub
+
     Private Sub nupdnAC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnAC.ValueChanged, nupdnAC.Click
 
         txtAC.Text = Format(nupdnAC.Value, "")
