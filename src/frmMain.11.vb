@@ -520,4 +520,151 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub radASOapp_CheckedChanged(sender As Object, e As EventArgs) Handles radASOapp.CheckedChanged
+        radRestoPrev.Enabled = False
+        radRestoPrev.Checked = False
+        If radASOapp.Checked = True Then
+            tabMain.TabPages.Clear()
+            tabMain.TabPages.Add(tpgAccuStep)
+            tabMain.TabPages.Add(tpgAnalog)
+            tabMain.TabPages.Add(tpgComm)
+            tabMain.TabPages.Add(tpgIO)
+            tabMain.TabPages.Add(tpgMotion)
+            tabMain.TabPages.Add(tpgDefaults)
+            SetSpeedAppLayout()
+            SetAppOrRecall("ASO", strASOappname, e)
+        End If
+    End Sub
+    Private Sub radASVapp_CheckedChanged(sender As Object, e As EventArgs) Handles radASVapp.CheckedChanged
+        radRestoPrev.Enabled = False
+        radRestoPrev.Checked = False
+        ' The ES box in the comm frame belongs to ASV only.
+        fraES.Visible = radASVapp.Checked
+        If radASVapp.Checked = True Then
+            tabMain.TabPages.Clear()
+            tabMain.TabPages.Add(tpgAccuStep)
+            tabMain.TabPages.Add(tpgComm)
+            tabMain.TabPages.Add(tpgIO)
+            tabMain.TabPages.Add(tpgMotion)
+            tabMain.TabPages.Add(tpgDefaults)
+            SetSpeedAppLayout()
+            SetAppOrRecall("ASV", strASVappname, e)
+        End If
+    End Sub
+    ''' <summary>
+    ''' Controls shown for ASO and ASV: the input debounce settings, the stop polarity and both
+    ''' motion pages, without the current mode and clock inversion of ASM.
+    ''' </summary>
+    Private Sub SetSpeedAppLayout()
+        tabMain.SelectedIndex = 0
+        lblID.Visible = True
+        txtID.Visible = True
+        nupdnID.Visible = True
+        lblDD.Visible = True
+        txtDD.Visible = True
+        nupdnDD.Visible = True
+        lblSD.Visible = True
+        txtSD.Visible = True
+        nupdnSD.Visible = True
+        lblCM.Visible = False
+        txtCM.Visible = False
+        nupdnCM.Visible = False
+        fraCI.Visible = False
+        lblSP.Visible = True
+        txtSP.Visible = True
+        nupdnSP.Visible = True
+        mnuLive.Enabled = True
+        TabMotion.TabPages.Clear()
+        TabMotion.TabPages.Add(tpgMotion1)
+        TabMotion.TabPages.Add(tpgMotion2)
+    End Sub
+    ''' <summary>
+    ''' As the ASM and AST handlers do after their layout: offers to download the application the
+    ''' drive lacks, or reads the drive when it holds it.
+    ''' </summary>
+    Private Sub SetAppOrRecall(ByVal strCode As String, ByVal strAppFile As String, ByVal e As EventArgs)
+        Dim PromptForAppDownload As String
+        Dim strApp As String = DetectApp(False)
+        If strApp <> strCode And strApp <> "ERR" And strApp <> "ASI" And strApp <> "MDI" And strApp <> "" Then 'wrong app, prompt to change
+            cmdSet.Enabled = False
+            cmdSC0.Enabled = False
+            cmdSC1.Enabled = False
+            If blnShowAppChangeWarning Then
+                PromptForAppDownload = "      The attached device has not been set as an '" & strCode & "'." & vbCrLf & _
+                    "In order to change parameters the application must be set. " & vbCrLf & _
+                    " Would you like to set it now?"
+                frmMsgBoxZenlaza.MsgBoxMG(PromptForAppDownload, MsgBoxStyle.YesNo, strCode & " Application Not Installed", "help.png", True, 0)
+                blnShowAppChangeWarning = ((frmMsgBoxZenlaza.Tag And 15) = 0)
+                If (frmMsgBoxZenlaza.Tag And 240) / 16 = MsgBoxResult.Yes Then
+                    SetApplication(False)
+                End If
+            Else
+                SetApplication(False)
+            End If
+        ElseIf strApp = "ERR" Then
+            cmdSet.Enabled = False
+            cmdSC0.Enabled = False
+            cmdSC1.Enabled = False
+            intPress = MsgBox("Communication port not open or in use?", MsgBoxStyle.OkOnly, _
+                title:="Port Error")
+        ElseIf strApp = "" Then
+            cmdSet.Enabled = False
+            cmdSC0.Enabled = False
+            cmdSC1.Enabled = False
+            intPress = MsgBox("Application or device not detected. Force application download?", _
+            MsgBoxStyle.YesNo, title:="Application Read Error")
+            If intPress = MsgBoxResult.Yes Then
+                SetApplication(False)
+            End If
+        ElseIf strApp = strCode Then
+            Dim A As String
+            A = Mid(strAppFile, 5, 1) & "." & Mid(strAppFile, 7, 1) & "." & Mid(strAppFile, 9, 2)
+            If A <> strCurAppVer Then
+                PromptForAppDownload = "The attached device has a different version of '" & strCode & "' firmware." & vbCrLf & _
+                "Would you like to upgrade to version " & A & " now?"
+                frmMsgBoxZenlaza.MsgBoxMG(PromptForAppDownload, MsgBoxStyle.YesNo, _
+                "Different " & strCode & " application version detected", "help.png", False, 0)
+                If (frmMsgBoxZenlaza.Tag And 240) / 16 = MsgBoxResult.Yes Then
+                    SetApplication(False)
+                End If
+            End If
+            If cmdRecall.Enabled = True Then
+                cmdRecall_Click(0, e)
+            End If
+        ElseIf strApp = "ASI" Or strApp = "MDI" Then
+            intPress = MsgBox("MDI and ASI controllers can not be used with this " & _
+            "Graphical User Interface.  Use terminal interface.", _
+            MsgBoxStyle.Critical, title:="Motion Controller Detected.")
+        End If
+        StorePrev()
+    End Sub
+    Private Sub cmdFindCom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindCom.Click
+        Dim strApp As String
+        For iPort As Integer = 0 To cboPort.Items.Count - 1
+            cboPort.SelectedIndex = iPort
+            For iBaud As Integer = 1 To 5
+                lBaud = strBDarray(iBaud)
+                SetCommSettings()
+                strApp = DetectApp(False)
+                If strApp <> "ERR" And strApp <> "" Then
+                    lblMsgs.Text = "Drive found on " & tsslblBaud.Text
+                    Exit Sub
+                End If
+            Next
+        Next
+        MsgBox("No drive answered on any port at any baud rate.", MsgBoxStyle.Exclamation, "Find my com settings")
+    End Sub
+    Private Sub mnuComTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuComTests.Click
+        Dim strApp As String = DetectApp(True)
+        MsgBox("Application: " & strApp & vbCrLf & "Version: " & strCurAppVer & vbCrLf & "Reply: " & strSend2ScptDbg, _
+            MsgBoxStyle.Information, "Communication Tests")
+    End Sub
+    Private Sub tUsageTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUsageTimer.Tick
+        If blnHideProgBar Then
+            ssbProgBar.Visible = False
+            blnHideProgBar = False
+            tUsageTimer.Enabled = False
+        End If
+    End Sub
+
 End Class

@@ -1,0 +1,124 @@
+''' <summary>
+''' What the tests share: the program's own frmMain default instance, shown once, talking to the
+''' drive stand-in (stubs/drive.sh), and a hand that answers the modal boxes the program opens.
+''' </summary>
+Public Module Ui
+
+    Public ReadOnly Repo As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Public Const DrivePort As String = "/dev/ttyACM0"
+
+    Public ReadOnly Property Main As prgAccuStep.frmMain
+        Get
+            Dim frm = prgAccuStep.My.MyProject.Forms.frmMain
+            If Not frm.Visible Then
+                frm.Show()
+                Application.DoEvents()
+            End If
+            Return frm
+        End Get
+    End Property
+
+    ''' <summary>Starts the stand-in holding app, and leaves its port alone in the list, closed.</summary>
+    Public Sub StartDrive(ByVal strApp As String, Optional ByVal strVersion As String = "1.0.05")
+        If Main.SerialPort1.IsOpen Then Main.SerialPort1.Close()
+        Run("bash", IO.Path.Combine(Repo, "stubs", "drive.sh") & " start " & strApp & " " & strVersion & " " & DrivePort)
+        Main.cboPort.Items.Clear()
+        Main.cboPort.Items.Add(DrivePort)
+        Main.cboPort.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Starts the stand-in and connects to it as a click on "Disconnected" does.</summary>
+    Public Sub Connect(ByVal strApp As String, Optional ByVal strVersion As String = "1.0.05")
+        StartDrive(strApp, strVersion)
+        prgAccuStep.modAccuStep.lBaud = 9600
+        Main.SetCommSettings()
+        Assert.True(Main.SerialPort1.IsOpen)
+    End Sub
+
+    Public Sub StopDrive()
+        If Main.SerialPort1.IsOpen Then Main.SerialPort1.Close()
+        Run("bash", IO.Path.Combine(Repo, "stubs", "drive.sh") & " stop " & DrivePort)
+    End Sub
+
+    ''' <summary>Every command the stand-in received, one a line.</summary>
+    Public Function DriveLog() As String
+        Return IO.File.ReadAllText("/tmp/drive-" & IO.Path.GetFileName(DrivePort) & ".log")
+    End Function
+
+    ''' <summary>The value the stand-in holds for a parameter.</summary>
+    Public Function DriveValue(ByVal strName As String) As String
+        For Each strLine In IO.File.ReadAllLines("/tmp/drive-" & IO.Path.GetFileName(DrivePort) & ".state")
+            If strLine.StartsWith(strName & "=") Then Return strLine.Substring(strName.Length + 1)
+        Next
+        Return Nothing
+    End Function
+
+    Private Sub Run(ByVal strFile As String, ByVal strArgs As String)
+        Using p = Process.Start(New ProcessStartInfo(strFile, strArgs) With {.UseShellExecute = False})
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Runs act; each modal box that opens meanwhile is answered by the next of strButtons, and its
+    ''' title and text are returned, one box a line.
+    ''' </summary>
+    Public Function Answering(ByVal act As Action, ByVal ParamArray strButtons() As String) As String
+        Dim strSeen As New Text.StringBuilder
+        Dim iNext As Integer = 0
+        Dim tHand As New Timer With {.Interval = 200}
+        AddHandler tHand.Tick,
+            Sub()
+                For Each frm As Form In Application.OpenForms
+                    If frm.Modal AndAlso iNext < strButtons.Length Then
+                        Dim cmd = FindButton(frm, strButtons(iNext))
+                        If cmd IsNot Nothing Then
+                            strSeen.AppendLine(frm.Text & ": " & TextOf(frm))
+                            iNext += 1
+                            cmd.PerformClick()
+                            Exit For
+                        End If
+                    End If
+                Next
+            End Sub
+        tHand.Start()
+        Try
+            act()
+        Finally
+            tHand.Stop()
+            tHand.Dispose()
+        End Try
+        Assert.True(iNext = strButtons.Length, "boxes answered: " & iNext & " of " & strButtons.Length & vbLf & strSeen.ToString)
+        Return strSeen.ToString
+    End Function
+
+    Private Function FindButton(ByVal ctl As Control, ByVal strText As String) As Button
+        For Each c As Control In ctl.Controls
+            If TypeOf c Is Button AndAlso c.Visible AndAlso c.Text.Replace("&", "") = strText Then Return c
+            Dim found = FindButton(c, strText)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ' A label's text, or the message of Mono's own message box, which draws it itself.
+    Private Function TextOf(ByVal frm As Form) As String
+        Dim fld = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fld IsNot Nothing Then Return fld.GetValue(frm)
+        Dim strText As String = ""
+        For Each c As Control In frm.Controls
+            If TypeOf c Is Label Then strText &= c.Text & " "
+        Next
+        Return strText
+    End Function
+
+    ''' <summary>Lets the program's timers run for ms milliseconds.</summary>
+    Public Sub Wait(ByVal ms As Integer)
+        Dim dtEnd = Now.AddMilliseconds(ms)
+        Do While Now < dtEnd
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+End Module
