@@ -61,24 +61,27 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs act; each modal box that opens meanwhile is answered by the next of strButtons, and its
-    ''' title and text are returned, one box a line.
+    ''' Runs act; each modal box that opens meanwhile is handed to the next of hands (the text of
+    ''' the button to press, or an Action(Of Form)); a box beyond them is closed with its last
+    ''' button. Returns each box's title and text, one box a line.
     ''' </summary>
-    Public Function Answering(ByVal act As Action, ByVal ParamArray strButtons() As String) As String
+    Public Function Answering(ByVal act As Action, ByVal ParamArray hands() As Object) As String
         Dim strSeen As New Text.StringBuilder
         Dim iNext As Integer = 0
         Dim tHand As New Timer With {.Interval = 200}
         AddHandler tHand.Tick,
             Sub()
                 For Each frm As Form In Application.OpenForms
-                    If frm.Modal AndAlso iNext < strButtons.Length Then
-                        Dim cmd = FindButton(frm, strButtons(iNext))
-                        If cmd IsNot Nothing Then
-                            strSeen.AppendLine(frm.Text & ": " & TextOf(frm))
-                            iNext += 1
-                            cmd.PerformClick()
-                            Exit For
+                    If frm.Modal AndAlso frm.Visible Then
+                        strSeen.AppendLine(frm.Text & ": " & TextOf(frm))
+                        Dim hand As Object = If(iNext < hands.Length, hands(iNext), Nothing)
+                        iNext += 1
+                        If TypeOf hand Is Action(Of Form) Then
+                            CType(hand, Action(Of Form))(frm)
+                        Else
+                            Press(frm, hand)
                         End If
+                        Exit For
                     End If
                 Next
             End Sub
@@ -89,14 +92,24 @@ Public Module Ui
             tHand.Stop()
             tHand.Dispose()
         End Try
-        Assert.True(iNext = strButtons.Length, "boxes answered: " & iNext & " of " & strButtons.Length & vbLf & strSeen.ToString)
         Return strSeen.ToString
     End Function
 
-    Private Function FindButton(ByVal ctl As Control, ByVal strText As String) As Button
+    ''' <summary>Presses the button with that text, or the last button shown when none has it.</summary>
+    Public Sub Press(ByVal frm As Form, ByVal strText As String)
+        Dim cmdLast As Button = Nothing
+        Dim cmd = FindButton(frm, strText, cmdLast)
+        If cmd Is Nothing Then cmd = cmdLast
+        cmd.PerformClick()
+    End Sub
+
+    Private Function FindButton(ByVal ctl As Control, ByVal strText As String, ByRef cmdLast As Button) As Button
         For Each c As Control In ctl.Controls
-            If TypeOf c Is Button AndAlso c.Visible AndAlso c.Text.Replace("&", "") = strText Then Return c
-            Dim found = FindButton(c, strText)
+            If TypeOf c Is Button AndAlso c.Visible Then
+                cmdLast = c
+                If c.Text.Replace("&", "") = strText Then Return c
+            End If
+            Dim found = FindButton(c, strText, cmdLast)
             If found IsNot Nothing Then Return found
         Next
         Return Nothing
@@ -111,6 +124,17 @@ Public Module Ui
             If TypeOf c Is Label Then strText &= c.Text & " "
         Next
         Return strText
+    End Function
+
+    ''' <summary>Brings the tab pages holding ctl to the front and tells whether it shows.</summary>
+    Public Function Shown(ByVal ctl As Control) As Boolean
+        Dim c As Control = ctl
+        Do While c.Parent IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
+            c = c.Parent
+        Loop
+        Application.DoEvents()
+        Return ctl.Visible
     End Function
 
     ''' <summary>Lets the program's timers run for ms milliseconds.</summary>

@@ -164,6 +164,7 @@ SL 0 -5000000..5000000"
             For Each n In u.Substring(3).Split(","c)
                 n = n.Trim()
                 Dim v = If(n = "VR", If(App = "", Nothing, App & " " & Ver), If(P.ContainsKey(n), P(n), Nothing))
+                If n = "ST" Then v = (CInt(v) Or If(P("AS") <> "0", 16, 0)).ToString() ' AS active
                 If v Is Nothing Then Return Bad(1)
                 vals.Add(v)
             Next
@@ -223,6 +224,7 @@ SL 0 -5000000..5000000"
             End If
         End If
         If n = "CF" AndAlso val = "1" Then P("LR") = "0" ' clears a locked rotor
+        If n = "SC" AndAlso val = "0" Then P("ST") = (CInt(P("ST")) Or 128).ToString() ' calibration finished
         P(n) = val
         Return Nothing
     End Function
