@@ -323,6 +323,271 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub nupdnBD_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnBD.ValueChanged, nupdnBD.Click
+
+        txtBD.Text = strBDarray(nupdnBD.Value)
+        txtBD.ForeColor = Color.Blue
+
+        ' Positions 1 to 5 are the drive's BD codes, in the order Recall maps them.
+        intBDnew = Choose(nupdnBD.Value, 48, 96, 19, 38, 11)
+        If intBDnew = intBD Then
+            txtBD.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnEM_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnEM.ValueChanged, nupdnEM.Click
+
+        txtEM.Text = strEMarray(nupdnEM.Value)
+        txtEM.ForeColor = Color.Blue
+
+        iEMnew = (nupdnEM.Value)
+        If iEMnew = iEM Then
+            txtEM.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnMSEL_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnMSEL.ValueChanged, nupdnMSEL.Click
+
+        txtMSEL.Text = Format(iMSELarray(nupdnMSEL.Value), "")
+        txtMSEL.ForeColor = Color.Blue
+
+        iMSELnew = iMSELarray(nupdnMSEL.Value)
+        If iMSELnew = iMSEL Then
+            txtMSEL.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnEL_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnEL.ValueChanged, nupdnEL.Click
+
+        ' Line count at each position, the inverse of EncLookUPtble.
+        iELnew = Choose(nupdnEL.Value + 1, 100, 200, 250, 256, 400, 500, 512, 1000, 1024)
+        txtEL.Text = Format(iELnew, "")
+        txtEL.ForeColor = Color.Blue
+
+        If iELnew = iEL Then
+            txtEL.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnMU_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnMU.ValueChanged, nupdnMU.Click
+
+        txtMU.Text = Format(nupdnMU.Value, "")
+        txtMU.ForeColor = Color.Blue
+
+        strMUnew = txtMU.Text
+        If strMUnew = strMU Then
+            txtMU.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCA_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCA.ValueChanged, nupdnCA.Click
+
+        txtCA.Text = Format(nupdnCA.Value, "")
+        txtCA.ForeColor = Color.Blue
+
+        iCAnew = (nupdnCA.Value)
+        If iCAnew = iCA Then
+            txtCA.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCA2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCA2.ValueChanged, nupdnCA2.Click
+
+        txtCA2.Text = Format(nupdnCA2.Value, "")
+        txtCA2.ForeColor = Color.Blue
+
+        iCA2new = (nupdnCA2.Value)
+        If iCA2new = iCA2 Then
+            txtCA2.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCB_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCB.ValueChanged, nupdnCB.Click
+
+        txtCB.Text = Format(nupdnCB.Value, "")
+        txtCB.ForeColor = Color.Blue
+
+        iCBnew = (nupdnCB.Value)
+        If iCBnew = iCB Then
+            txtCB.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCC.ValueChanged, nupdnCC.Click
+
+        txtCC.Text = Format(nupdnCC.Value, "")
+        txtCC.ForeColor = Color.Blue
+
+        iCCnew = (nupdnCC.Value)
+        If iCCnew = iCC Then
+            txtCC.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCM_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCM.ValueChanged, nupdnCM.Click
+
+        txtCM.Text = Format(nupdnCM.Value, "")
+        txtCM.ForeColor = Color.Blue
+
+        iCMnew = (nupdnCM.Value)
+        If iCMnew = iCM Then
+            txtCM.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCT_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCT.ValueChanged, nupdnCT.Click
+
+        txtCT.Text = Format(nupdnCT.Value, "")
+        txtCT.ForeColor = Color.Blue
+
+        u16CTnew = (nupdnCT.Value)
+        If u16CTnew = u16CT Then
+            txtCT.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnCW_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnCW.ValueChanged, nupdnCW.Click
+
+        txtCW.Text = Format(nupdnCW.Value, "")
+        txtCW.ForeColor = Color.Blue
+
+        iCWnew = (nupdnCW.Value)
+        If iCWnew = iCW Then
+            txtCW.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnFE_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnFE.ValueChanged, nupdnFE.Click
+
+        txtFE.Text = Format(nupdnFE.Value, "")
+        txtFE.ForeColor = Color.Blue
+
+        iFEnew = (nupdnFE.Value)
+        If iFEnew = iFE Then
+            txtFE.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnFM_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnFM.ValueChanged, nupdnFM.Click
+
+        txtFM.Text = Format(nupdnFM.Value, "")
+        txtFM.ForeColor = Color.Blue
+
+        iFMnew = (nupdnFM.Value)
+        If iFMnew = iFM Then
+            txtFM.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnFX_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnFX.ValueChanged, nupdnFX.Click
+
+        txtFX.Text = Format(nupdnFX.Value, "")
+        txtFX.ForeColor = Color.Blue
+
+        iFXnew = (nupdnFX.Value)
+        If iFXnew = iFX Then
+            txtFX.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnHC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnHC.ValueChanged, nupdnHC.Click
+
+        txtHC.Text = Format(nupdnHC.Value, "")
+        txtHC.ForeColor = Color.Blue
+
+        iHCnew = (nupdnHC.Value)
+        If iHCnew = iHC Then
+            txtHC.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnHT_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnHT.ValueChanged, nupdnHT.Click
+
+        txtHT.Text = Format(nupdnHT.Value, "")
+        txtHT.ForeColor = Color.Blue
+
+        intHTnew = (nupdnHT.Value)
+        If intHTnew = intHT Then
+            txtHT.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnLD_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnLD.ValueChanged, nupdnLD.Click
+
+        txtLD.Text = Format(nupdnLD.Value, "")
+        txtLD.ForeColor = Color.Blue
+
+        intLDnew = (nupdnLD.Value)
+        If intLDnew = intLD Then
+            txtLD.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnLG_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnLG.ValueChanged, nupdnLG.Click
+
+        txtLG.Text = Format(nupdnLG.Value, "")
+        txtLG.ForeColor = Color.Blue
+
+        intLGnew = (nupdnLG.Value)
+        If intLGnew = intLG Then
+            txtLG.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnLT_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnLT.ValueChanged, nupdnLT.Click
+
+        txtLT.Text = Format(nupdnLT.Value, "")
+        txtLT.ForeColor = Color.Blue
+
+        u16LTnew = (nupdnLT.Value)
+        If u16LTnew = u16LT Then
+            txtLT.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnMF_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnMF.ValueChanged, nupdnMF.Click
+
+        txtMF.Text = Format(nupdnMF.Value, "")
+        txtMF.ForeColor = Color.Blue
+
+        intMFnew = (nupdnMF.Value)
+        If intMFnew = intMF Then
+            txtMF.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnRC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnRC.ValueChanged, nupdnRC.Click
+
+        txtRC.Text = Format(nupdnRC.Value, "")
+        txtRC.ForeColor = Color.Blue
+
+        iRCnew = (nupdnRC.Value)
+        If iRCnew = iRC Then
+            txtRC.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnSP_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnSP.ValueChanged, nupdnSP.Click
+
+        txtSP.Text = Format(nupdnSP.Value, "")
+        txtSP.ForeColor = Color.Blue
+
+        iSPnew = (nupdnSP.Value)
+        If iSPnew = iSP Then
+            txtSP.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub nupdnSS_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nupdnSS.ValueChanged, nupdnSS.Click
+
+        txtSS.Text = Format(nupdnSS.Value, "")
+        txtSS.ForeColor = Color.Blue
+
+        iSSnew = (nupdnSS.Value)
+        If iSSnew = iSS Then
+            txtSS.ForeColor = Color.Black
+        End If
+    End Sub
     
     Private Sub chkMU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMU.CheckedChanged
         'Update the string strMUnew with the new SAT parms
@@ -670,6 +935,122 @@ Partial Public Class frmMain
         End If
 
         If iO2new = iO2 Then txtO2.ForeColor = Color.Black
+    End Sub
+
+    Private Sub txtAF_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAF.KeyPress, txtAF.TextChanged
+
+        txtAF.ForeColor = Color.Blue
+
+        If IsNumeric(txtAF.Text) = False Then
+            nupdnAF.Value = nupdnAF.Maximum
+            nupdnAF.Value = iAF
+            Exit Sub
+        End If
+
+        If Val(txtAF.Text) < 1 Or Val(txtAF.Text) > 1023 Then
+            txtAF.ForeColor = Color.Red
+            Exit Sub
+        Else
+            nupdnAF.Value = Val(txtAF.Text)
+        End If
+
+    End Sub
+
+    Private Sub txtAC_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAC.KeyPress, txtAC.TextChanged
+
+        txtAC.ForeColor = Color.Blue
+
+        If IsNumeric(txtAC.Text) = False Then
+            nupdnAC.Value = nupdnAC.Maximum
+            nupdnAC.Value = iAC
+            Exit Sub
+        End If
+
+        If Val(txtAC.Text) < 0 Or Val(txtAC.Text) > 1022 Then
+            txtAC.ForeColor = Color.Red
+            Exit Sub
+        Else
+            nupdnAC.Value = Val(txtAC.Text)
+        End If
+
+    End Sub
+
+    Private Sub txtAD_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAD.KeyPress, txtAD.TextChanged
+
+        txtAD.ForeColor = Color.Blue
+
+        If IsNumeric(txtAD.Text) = False Then
+            nupdnAD.Value = nupdnAD.Maximum
+            nupdnAD.Value = iAD
+            Exit Sub
+        End If
+
+        If Val(txtAD.Text) < 0 Or Val(txtAD.Text) > 255 Then
+            txtAD.ForeColor = Color.Red
+            Exit Sub
+        Else
+            nupdnAD.Value = Val(txtAD.Text)
+        End If
+
+    End Sub
+
+    Private Sub txtAA_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAA.KeyPress, txtAA.TextChanged
+
+        txtAA.ForeColor = Color.Blue
+
+        If IsNumeric(txtAA.Text) = False Then
+            nupdnAA.Value = nupdnAA.Maximum
+            nupdnAA.Value = iAA
+            Exit Sub
+        End If
+
+        If Val(txtAA.Text) < 1 Or Val(txtAA.Text) > 1000 Then
+            txtAA.ForeColor = Color.Red
+            Exit Sub
+        Else
+            nupdnAA.Value = Val(txtAA.Text)
+        End If
+
+    End Sub
+
+    Private Sub chkAO1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAO1.CheckedChanged, chkAO2.CheckedChanged, chkAO4.CheckedChanged, chkAO8.CheckedChanged, chkAO16.CheckedChanged, chkAO32.CheckedChanged, chkAO64.CheckedChanged, chkAO128.CheckedChanged, chkAO256.CheckedChanged, chkAO512.CheckedChanged, chkAO1024.CheckedChanged
+
+        fraAO.ForeColor = Color.Blue
+
+        intAOnew = BuildAttnOut()
+
+        If intAOnew = intAO Then fraAO.ForeColor = Color.Black
+
+    End Sub
+
+    Private Sub chkCI1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCI1.CheckedChanged, chkCI2.CheckedChanged
+
+        fraCI.ForeColor = Color.Blue
+
+        ' Each Tag is the box's bit in CI, as Recall reads it.
+        iCInew = 0
+        If chkCI1.Checked Then iCInew += chkCI1.Tag
+        If chkCI2.Checked Then iCInew += chkCI2.Tag
+
+        If iCInew = iCI Then fraCI.ForeColor = Color.Black
+
+    End Sub
+
+    Private Sub txtPWM1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPWM1.KeyPress, txtPWM1.TextChanged, txtPWM2.KeyPress, txtPWM2.TextChanged, txtPWM3.KeyPress, txtPWM3.TextChanged, txtPWM4.KeyPress, txtPWM4.TextChanged
+
+        fraPW.ForeColor = Color.Blue
+
+        ' All four must be numeric; otherwise the frame turns red and strPWnew keeps its last value.
+        If IsNumeric(txtPWM1.Text) = False Or IsNumeric(txtPWM2.Text) = False Or IsNumeric(txtPWM3.Text) = False Or IsNumeric(txtPWM4.Text) = False Then
+            fraPW.ForeColor = Color.Red
+            Exit Sub
+        End If
+
+        ' The same comma-separated form BuildPWMset parses.
+        strPWnew = txtPWM1.Text & "," & txtPWM2.Text & "," & txtPWM3.Text & "," & txtPWM4.Text
+
+        If strPWnew = strPW Then fraPW.ForeColor = Color.Black
+
     End Sub
 
 End Class
