@@ -48,7 +48,7 @@ Public Class LinkTests
     <Fact>
     Public Sub FindMyComSettingsOpensThePortTheDriveAnswersOn()
         StartDrive("AST")
-        Assert.Equal("", Answering(Sub() Main.cmdFindCom.PerformClick()))
+        Assert.Equal("", Answering(Sub() ClickOn(Main.cmdFindCom)))
         Assert.True(Main.SerialPort1.IsOpen)
         Assert.Equal(DrivePort, Main.cboPort.Text)
         Assert.Equal("Drive found on " & Main.tsslblBaud.Text, Main.lblMsgs.Text)

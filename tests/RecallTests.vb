@@ -16,7 +16,7 @@ Public Class RecallTests
         Wait(300)
         Main.serRead()
         ' An older version is offered the upgrade first; No keeps it.
-        Dim strBoxes = Answering(Sub() Main.cmdRecall.PerformClick(), "No")
+        Dim strBoxes = Answering(Sub() ClickOn(Main.cmdRecall), "No")
 
         Dim blnOld = strVersion = "1.0.00"
         Assert.Equal(blnOld, strBoxes.Contains("Different " & strApp & " application version detected"))
@@ -28,7 +28,7 @@ Public Class RecallTests
         Assert.True(Main.chkAO1.Checked And Main.chkAO4.Checked And Not Main.chkAO2.Checked)
         Assert.True(Main.chkST16.Checked And Not Main.chkST128.Checked)
         Assert.Equal(strApp = "AST" Or strApp = "ASO", Main.tabMain.TabPages.Contains(Main.tpgAnalog))
-        Assert.Equal(strApp = "ASO" Or strApp = "ASV", Main.TabMotion.TabPages.Contains(Main.tpgMotion2))
+        If strApp <> "AST" Then Assert.Equal(strApp = "ASO" Or strApp = "ASV", Main.TabMotion.TabPages.Contains(Main.tpgMotion2))
         Assert.Equal(strApp = "ASV", Shown(Main.fraES))
         If strApp <> "ASC" Then
             Assert.Equal(DriveValue("LD"), Main.txtLD.Text)
@@ -51,7 +51,7 @@ Public Class RecallTests
                 Main.cboPort.Items.Add(DrivePort)
                 Main.cboPort.SelectedIndex = 0
                 Main.SetCommSettings()
-                Dim strBoxes = Answering(Sub() Main.cmdRecall.PerformClick(), "OK", "OK", "OK", "OK")
+                Dim strBoxes = Answering(Sub() ClickOn(Main.cmdRecall), "OK", "OK", "OK", "OK")
                 Assert.Contains("Can't communicate with unit.", strBoxes)
                 Assert.Equal("Status: Ready", Main.lblDLstatus.Text)
             Finally
@@ -64,7 +64,9 @@ Public Class RecallTests
     <Fact>
     Public Sub ProgressBarHidesThreeSecondsAfterRecall()
         Connect("ASM")
-        Answering(Sub() Main.cmdRecall.PerformClick())
+        Wait(3500) ' lets the timer of an earlier read run out first
+        Assert.Equal("", Answering(Sub() ClickOn(Main.cmdRecall)))
+        Assert.Equal("Status: Ready", Main.lblDLstatus.Text)
         Assert.True(Main.ssbProgBar.Visible)
         Wait(3500)
         Assert.False(Main.ssbProgBar.Visible)

@@ -5,7 +5,8 @@
 Public Module Ui
 
     Public ReadOnly Repo As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-    Public Const DrivePort As String = "/dev/ttyACM0"
+    ' DRIVE_PORT lets two checkouts test side by side; never /dev/ttyS0, this machine's console.
+    Public ReadOnly DrivePort As String = If(Environment.GetEnvironmentVariable("DRIVE_PORT"), "/dev/ttyACM0")
 
     Public ReadOnly Property Main As prgAccuStep.frmMain
         Get
@@ -136,6 +137,12 @@ Public Module Ui
         Application.DoEvents()
         Return ctl.Visible
     End Function
+
+    ''' <summary>Clicks a button as a user does, on its own tab page.</summary>
+    Public Sub ClickOn(ByVal cmd As Button)
+        Assert.True(Shown(cmd) And cmd.Enabled, cmd.Name & " can't be clicked")
+        cmd.PerformClick()
+    End Sub
 
     ''' <summary>Lets the program's timers run for ms milliseconds.</summary>
     Public Sub Wait(ByVal ms As Integer)
