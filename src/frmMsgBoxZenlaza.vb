@@ -17,7 +17,7 @@ Public Class frmMsgBoxZenlaza
             picIcon.Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, strImage))
         End If
 
-        cmdButton2.Visible = True
+        Dim blnTwoButtons As Boolean = True
         If (iStyle And MsgBoxStyle.Information) = MsgBoxStyle.Information Then
             SetButton(cmdButton1, "Info", MsgBoxResult.Ok)
             SetButton(cmdButton2, "Cancel", MsgBoxResult.Cancel)
@@ -26,10 +26,11 @@ Public Class frmMsgBoxZenlaza
             SetButton(cmdButton2, "No", MsgBoxResult.No)
         Else
             SetButton(cmdButton1, "OK", MsgBoxResult.Ok)
-            cmdButton2.Visible = False
+            blnTwoButtons = False
         End If
+        cmdButton2.Visible = blnTwoButtons
         ' Closing the box from its title bar answers with the last button shown.
-        iResult = If(cmdButton2.Visible, cmdButton2.Tag, cmdButton1.Tag)
+        iResult = If(blnTwoButtons, cmdButton2.Tag, cmdButton1.Tag)
 
         If iSound = 1 Then Media.SystemSounds.Exclamation.Play()
         ShowDialog()
