@@ -344,7 +344,7 @@ Partial Public Class frmMain
 
             ssbProgBar.Value = 50
             'Write DD
-            If txtDD.ForeColor = Color.Blue And (radASOapp.Checked = True Or radASTapp.Checked = True And radASVapp.Checked = True) Then
+            If txtDD.ForeColor = Color.Blue And (radASOapp.Checked = True Or radASTapp.Checked = True Or radASVapp.Checked = True) Then
                 serWrite("DD=" & Format(iDDnew, "") & Chr(iMsgTerm))
                 msDelay(150)
                 txtDD.ForeColor = VerifyWrite("DD=", blnAskifWrite2Device)
