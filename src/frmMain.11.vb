@@ -111,6 +111,9 @@ Partial Public Class frmMain
         radRestoPrev.Checked = False
         If radCFGapp.Checked = True Then
             'restore default configuration
+            ' Mono moves the focus of a control on a page being removed into the emptied tabMain,
+            ' whose Enter then throws; with the focus on tabMain itself the pages go quietly.
+            tabMain.Focus()
             tabMain.TabPages.Clear()
             tabMain.TabPages.Add(tpgAccuStep)
             tabMain.TabPages.Add(tpgComm)
@@ -266,6 +269,7 @@ Partial Public Class frmMain
         radRestoPrev.Checked = False
         If radASMapp.Checked = True Then
             'restore default configuration
+            tabMain.Focus()
             tabMain.TabPages.Clear()
             tabMain.TabPages.Add(tpgAccuStep)
             tabMain.TabPages.Add(tpgComm)
@@ -362,6 +366,7 @@ Partial Public Class frmMain
         radRestoPrev.Enabled = False
         radRestoPrev.Checked = False
         If radASTapp.Checked = True Then
+            tabMain.Focus()
             tabMain.TabPages.Clear()
             tabMain.TabPages.Add(tpgAccuStep)
             tabMain.TabPages.Add(tpgAnalog)
@@ -524,6 +529,7 @@ Partial Public Class frmMain
         radRestoPrev.Enabled = False
         radRestoPrev.Checked = False
         If radASOapp.Checked = True Then
+            tabMain.Focus()
             tabMain.TabPages.Clear()
             tabMain.TabPages.Add(tpgAccuStep)
             tabMain.TabPages.Add(tpgAnalog)
@@ -541,6 +547,7 @@ Partial Public Class frmMain
         ' The ES box in the comm frame belongs to ASV only.
         fraES.Visible = radASVapp.Checked
         If radASVapp.Checked = True Then
+            tabMain.Focus()
             tabMain.TabPages.Clear()
             tabMain.TabPages.Add(tpgAccuStep)
             tabMain.TabPages.Add(tpgComm)

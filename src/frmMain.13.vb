@@ -36,7 +36,7 @@ Partial Public Class frmMain
     Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click
         If radRestoPrev.Checked Then
             Previous()
-            cmdRecall_Click(0, e)
+            RecallKeepingLog(e)
         ElseIf radRestoDef.Checked Then
             SetVARdefaults(True)
             WriteLoadedValues(e)
@@ -51,7 +51,16 @@ Partial Public Class frmMain
         StorePrev()
         Recall()
         Previous()
+        RecallKeepingLog(e)
+    End Sub
+
+    ''' <summary>
+    ''' The Recall that ends a restore clears txtDefaults; what Previous logged there is put back.
+    ''' </summary>
+    Private Sub RecallKeepingLog(ByVal e As System.EventArgs)
+        Dim strSent As String = txtDefaults.Text
         cmdRecall_Click(0, e)
+        txtDefaults.Text = strSent
     End Sub
 
     Private Sub mnuSaveSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveSettings.Click

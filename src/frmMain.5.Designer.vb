@@ -76,7 +76,7 @@ Partial Class frmMain
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(829, 443)
+        Me.TextBox1.Location = New System.Drawing.Point(436, 443)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(73, 20)
         Me.TextBox1.TabIndex = 56

@@ -195,9 +195,8 @@ SL 0 -5000000..5000000"
             If Not FTopen OrElse FTsel <> r.Substring(at + 1) Then Return Bad(3)
             r = r.Substring(0, at)
         End If
+        If r = "-" Then Return Bad(3) ' read only; a rule such as -5..5 is a range
         Select Case r(0)
-            Case "-"c
-                Return Bad(3)
             Case "Q"c
                 If v.Length >= 2 AndAlso v.StartsWith("""") AndAlso v.EndsWith("""") Then val = v.Substring(1, v.Length - 2)
             Case "N"c ' the character itself, or its code
