@@ -141,23 +141,9 @@ Public Class AppTests
         rad.PerformClick()
     End Sub
 
-    ' Answers Mono's file dialog as a user does: types the path into its file name box and
-    ' presses Open.
+    ' Answers Mono's file dialog as a user does: types the path and presses Open.
     Private Shared Function Choose(ByVal strPath As String) As Action(Of Form)
-        Return Sub(frm)
-                   Dim cbo = FileNameBox(frm)
-                   cbo.Text = strPath
-                   Press(frm, "Open")
-               End Sub
-    End Function
-
-    Private Shared Function FileNameBox(ByVal ctl As Control) As ComboBox
-        For Each c As Control In ctl.Controls
-            If c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then Return c
-            Dim found = FileNameBox(c)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
+        Return Sub(frm) TypeFileName(frm, strPath, "Open")
     End Function
 
     Private Shared Function TempFolder() As String

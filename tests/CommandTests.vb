@@ -14,9 +14,6 @@ Public Class CommandTests
     ' while the button's click runs, so it is answered from here, with OK.
     Private Function TypePath(ByVal strPath As String, ByVal strButton As String) As Action(Of Form)
         Return Sub(frm)
-                   For Each c As Control In frm.Controls
-                       If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = strPath
-                   Next
                    Using tPrompt As New Timer With {.Interval = 200}
                        AddHandler tPrompt.Tick,
                            Sub()
@@ -27,7 +24,7 @@ Public Class CommandTests
                                End If
                            End Sub
                        tPrompt.Start()
-                       Press(frm, strButton)
+                       TypeFileName(frm, strPath, strButton)
                    End Using
                End Sub
     End Function

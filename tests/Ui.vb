@@ -96,6 +96,17 @@ Public Module Ui
         Return strSeen.ToString
     End Function
 
+    ''' <summary>
+    ''' Types strPath into a Mono file dialog's file name box and presses strButton. The dialog shows
+    ''' the folder it remembers in ~/.mono/mwf_config, or the Desktop when that folder is gone, and an
+    ''' Open dialog refuses any file while the folder it shows is missing: the Desktop is made first.
+    ''' </summary>
+    Public Sub TypeFileName(ByVal frm As Form, ByVal strPath As String, ByVal strButton As String)
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory, Environment.SpecialFolderOption.DoNotVerify))
+        frm.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = strPath
+        Press(frm, strButton)
+    End Sub
+
     ''' <summary>Presses the button with that text, or the last button shown when none has it.</summary>
     Public Sub Press(ByVal frm As Form, ByVal strText As String)
         Dim cmdLast As Button = Nothing
