@@ -4,11 +4,6 @@ Imports System.Xml.Linq
 ''' <summary>Restore, settings files, Live mode, help boxes, drive commands, factory and debug mode, Exit.</summary>
 Public Class CommandTests
 
-    ' The commands the drive received since the log held iFrom characters.
-    Private Function LogSince(ByVal iFrom As Integer) As String
-        Return DriveLog().Substring(iFrom)
-    End Function
-
     ' Mono's file dialogs are forms of their own: a user types the path into the file name box and
     ' presses the dialog's button. Save then asks whether to create the new file; that box opens
     ' while the button's click runs, so it is answered from here, with OK.
@@ -54,10 +49,7 @@ Public Class CommandTests
     <Fact>
     Public Sub RestoreDefaultsWritesTheDefaults()
         Connect("ASM")
-        Main.serWrite("LD=77" & vbCr)
-        Main.serWrite("CC=60" & vbCr)
-        Wait(300)
-        Main.serRead()
+        SendToDrive("LD=77", "CC=60")
         ClickOn(Main.cmdRecall)
         Dim iFrom = DriveLog().Length
 
@@ -76,9 +68,7 @@ Public Class CommandTests
     <Fact>
     Public Sub SaveSettingsWritesTheValuesToAnXmlFile()
         Connect("ASM")
-        Main.serWrite("LD=2468" & vbCr)
-        Wait(300)
-        Main.serRead()
+        SendToDrive("LD=2468")
         ClickOn(Main.cmdRecall)
         Dim strFile = IO.Path.Combine(IO.Path.GetTempPath(), "misc-save-" & Guid.NewGuid().ToString("N") & ".xml")
         Try
@@ -97,9 +87,7 @@ Public Class CommandTests
     <Fact>
     Public Sub LoadSettingsWritesTheFileAndDefaultsForWhatItLacks()
         Connect("ASM")
-        Main.serWrite("CC=60" & vbCr)
-        Wait(300)
-        Main.serRead()
+        SendToDrive("CC=60")
         ClickOn(Main.cmdRecall)
         Dim strFile = IO.Path.Combine(IO.Path.GetTempPath(), "misc-load-" & Guid.NewGuid().ToString("N") & ".xml")
         IO.File.WriteAllText(strFile, "<Settings><LD>1357</LD><HT>600</HT></Settings>")

@@ -12,9 +12,7 @@ Public Class RecallTests
     <InlineData("ASV", "1.0.05")>
     Public Sub RecallShowsWhatTheDriveHolds(ByVal strApp As String, ByVal strVersion As String)
         Connect(strApp, strVersion)
-        Main.serWrite("AO=5" & vbCr)
-        Wait(300)
-        Main.serRead()
+        SendToDrive("AO=5")
         ' An older version is offered the upgrade first; No keeps it.
         Dim strBoxes = Answering(Sub() ClickOn(Main.cmdRecall), "No")
 

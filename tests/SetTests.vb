@@ -269,14 +269,12 @@ Public Class SetTests
 
     ''' <summary>The commands the stand-in received after iFrom characters of its log.</summary>
     Private Function Sent(ByVal iFrom As Integer) As String()
-        Return DriveLog().Substring(iFrom).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Return LogSince(iFrom).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
     ' The drive refuses a command it doesn't know and keeps why in ER.
     Private Sub MakeAnError()
-        Main.serWrite("ZZ=1" & vbCr)
-        Wait(300)
-        Main.serRead()
+        SendToDrive("ZZ=1")
         Assert.NotEqual("0", DriveValue("ER"))
     End Sub
 

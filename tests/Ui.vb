@@ -41,9 +41,23 @@ Public Module Ui
         Run("bash", IO.Path.Combine(Repo, "stubs", "drive.sh") & " stop " & DrivePort)
     End Sub
 
+    ''' <summary>Sends commands straight down the program's open port and reads away the answers.</summary>
+    Public Sub SendToDrive(ByVal ParamArray strCommands() As String)
+        For Each strCommand In strCommands
+            Main.serWrite(strCommand & vbCr)
+        Next
+        Wait(300)
+        Main.serRead()
+    End Sub
+
     ''' <summary>Every command the stand-in received, one a line.</summary>
     Public Function DriveLog() As String
         Return IO.File.ReadAllText("/tmp/drive-" & IO.Path.GetFileName(DrivePort) & ".log")
+    End Function
+
+    ''' <summary>The commands the stand-in received since its log held iFrom characters.</summary>
+    Public Function LogSince(ByVal iFrom As Integer) As String
+        Return DriveLog().Substring(iFrom)
     End Function
 
     ''' <summary>The value the stand-in holds for a parameter.</summary>
