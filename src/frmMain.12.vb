@@ -750,7 +750,8 @@ Partial Public Class frmMain
             txtDN.ForeColor = Color.Red
         End If
 
-        If strDNnew = strDN Then txtDN.ForeColor = Color.Black
+        ' strDNnew holds the code; strDN, like the box, the character.
+        If txtDN.Text = strDN Then txtDN.ForeColor = Color.Black
 
     End Sub
 

@@ -66,11 +66,10 @@ Partial Public Class frmMain
     Private Sub mnuSaveSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveSettings.Click
         If sfdSaveFile.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
         ' One element per setting StorePrev covers, named by its mnemonic (MS for iMSEL, R1 for
-        ' the option set, CA2 for the second CA argument). Recall keeps DN as its character, but
-        ' Previous sends strDNprev as a character code like strDNdef, so the code is saved.
+        ' the option set, CA2 for the second CA argument).
         Dim xSettings As New XElement("Settings",
             New XElement("BD", intBD), New XElement("CE", iCE), New XElement("CK", iCK),
-            New XElement("DG", iDG), New XElement("DN", Asc(strDN)), New XElement("EM", iEM),
+            New XElement("DG", iDG), New XElement("DN", strDN), New XElement("EM", iEM),
             New XElement("PN", strPN), New XElement("PY", iPY), New XElement("QD", iQD),
             New XElement("SN", strSN), New XElement("ES", iES), New XElement("DE", iDE),
             New XElement("HT", intHT), New XElement("RC", iRC), New XElement("HC", iHC),
@@ -210,22 +209,26 @@ Partial Public Class frmMain
         msDelay(150)
         ' Echo modes 1 and 2 send no echo, so VerifyWrite is told not to look for one.
         txtUnlock.ForeColor = VerifyWrite("FT=", Not (iEM = 1 Or iEM = 2))
+        ' The factory fields can be edited once the drive takes the code.
+        For Each fra As GroupBox In {fraOptionSet, fraENCft, fraPNft, fraSNft, fraPWMft}
+            fra.Enabled = txtUnlock.ForeColor <> Color.Red
+        Next
     End Sub
 
-    Private Sub txtPWMft_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMSKft.TextChanged, txtPERft.TextChanged, txtFRQft.TextChanged, txtCTLft.TextChanged
+    Private Sub txtPWMft_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMSKft.KeyPress, txtMSKft.TextChanged, txtPERft.KeyPress, txtPERft.TextChanged, txtFRQft.KeyPress, txtFRQft.TextChanged, txtCTLft.KeyPress, txtCTLft.TextChanged
         fraPWMft.ForeColor = Color.Blue
         ' The order Recall fills them in; WriteSettings sends strPWnew as it is under FT=2.
         strPWnew = txtMSKft.Text & "," & txtPERft.Text & "," & txtFRQft.Text & "," & txtCTLft.Text
         If strPWnew = strPW Then fraPWMft.ForeColor = Color.Black
     End Sub
 
-    Private Sub txtOpt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOpt1.TextChanged, txtOpt2.TextChanged, txtOpt3.TextChanged
+    Private Sub txtOpt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOpt1.KeyPress, txtOpt1.TextChanged, txtOpt2.KeyPress, txtOpt2.TextChanged, txtOpt3.KeyPress, txtOpt3.TextChanged
         fraOptionSet.ForeColor = Color.Blue
         strOPTnew = txtOpt1.Text & "," & txtOpt2.Text & "," & txtOpt3.Text
         If strOPTnew = strOPT Then fraOptionSet.ForeColor = Color.Black
     End Sub
 
-    Private Sub txtPNft_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPNft.TextChanged
+    Private Sub txtPNft_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPNft.KeyPress, txtPNft.TextChanged
         fraPNft.ForeColor = Color.Blue
         strPNnew = txtPNft.Text
         If strPNnew = strPN Then fraPNft.ForeColor = Color.Black
@@ -237,7 +240,7 @@ Partial Public Class frmMain
         If strSNnew = strSN Then fraSNft.ForeColor = Color.Black
     End Sub
 
-    Private Sub txtENClineFT_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtENClineFT.TextChanged
+    Private Sub txtENClineFT_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtENClineFT.KeyPress, txtENClineFT.TextChanged
         fraENCft.ForeColor = Color.Blue
         iELnew = Val(txtENClineFT.Text)
         If iELnew = iEL Then fraENCft.ForeColor = Color.Black

@@ -87,14 +87,13 @@ Partial Public Class frmMain
 
             'DN Act as master or slave
             If strDN <> strDNprev And Asc(strDNprev) <> 33 Then
-                serWrite("DN=" & Format(strDNprev, "") & Chr(iMsgTerm))
+                ' strDNprev holds the character; the drive takes its code, as WriteSettings sends it.
+                serWrite("DN=" & Format(Asc(strDNprev), "") & Chr(iMsgTerm))
                 msDelay(150)
                 txtDN.ForeColor = VerifyWrite("DN=", blnOnlyOnce)
-                txtDefaults.Text = txtDefaults.Text & "DN=" & Format(strDNprev, "") & vbCrLf
+                txtDefaults.Text = txtDefaults.Text & "DN=" & Format(Asc(strDNprev), "") & vbCrLf
                 If txtDN.ForeColor = Color.Blue Then
-                    ' strDNprev is treated as numeric text holding a character code, so "65"
-                    ' stores "A". Non-numeric text makes CInt throw.
-                    strDN = Chr(CInt(strDNprev))
+                    strDN = strDNprev
                 End If
             End If
 
@@ -630,7 +629,7 @@ Partial Public Class frmMain
         End Try
 
         ' Reached after the Try block whether or not it threw. The empty Catch means any exception
-        ' (for example from Asc or CInt on the DN value) skips every remaining parameter and the
+        ' (for example from Asc on an empty DN value) skips every remaining parameter and the
         ' final error read, yet the bar still ends at 100 in green.
         ssbProgBar.Value = 100
         ssbProgBar.ForeColor = Color.Green

@@ -109,7 +109,7 @@ Public Module modAccuStep
     Public strBV As String
     Public strCMDline As String
     Public strCurAppVer As String
-    Public strDN, strDNnew, strDNprev As String, strDNdef As String = "65"
+    Public strDN, strDNnew, strDNprev As String, strDNdef As String = "A"
     Public strInstDir As String
     Public strMU, strMUnew, strMUprev As String, strMUdef As String = "0"
     Public strOPT, strOPTnew, strOPTprev As String, strOPTdef As String = ""

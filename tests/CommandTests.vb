@@ -30,8 +30,13 @@ Public Class CommandTests
         ClickOn(Main.cmdRecall)
         Dim strLD = DriveValue("LD")
         Main.txtLD.Text = "4321"
+        ' DN comes before QD in Previous: a failed DN write would leave QD unrestored.
+        Main.txtDN.Text = "B"
+        Main.radQDenb.Checked = True
         ClickOn(Main.cmdSet)
         Assert.Equal("4321", DriveValue("LD"))
+        Assert.Equal("66", DriveValue("DN"))
+        Assert.Equal("1", DriveValue("QD"))
         Dim iFrom = DriveLog().Length
 
         Assert.True(Main.radRestoPrev.Enabled)
@@ -39,7 +44,11 @@ Public Class CommandTests
         Assert.Equal("", Answering(Sub() ClickOn(Main.cmdRestore)))
 
         Assert.Equal(strLD, DriveValue("LD"))
+        Assert.Equal("65", DriveValue("DN"))
+        Assert.Equal("0", DriveValue("QD"))
         Assert.Contains("LD=" & strLD & vbCrLf, Main.txtDefaults.Text)
+        Assert.Contains("DN=65" & vbCrLf, Main.txtDefaults.Text)
+        Assert.Equal("A", Main.txtDN.Text)
         Dim strSent = LogSince(iFrom)
         Assert.Contains("PR LD", strSent.Substring(strSent.IndexOf("LD=" & strLD)))
         Assert.Equal(strLD, Main.txtLD.Text)
@@ -77,7 +86,7 @@ Public Class CommandTests
             Dim xSettings = XDocument.Load(strFile).Root
             Assert.Equal("2468", xSettings.Element("LD").Value)
             Assert.Equal(DriveValue("CC"), xSettings.Element("CC").Value)
-            Assert.Equal(DriveValue("DN"), xSettings.Element("DN").Value)
+            Assert.Equal("A", xSettings.Element("DN").Value)
             Assert.Equal(DriveValue("MS"), xSettings.Element("MS").Value)
         Finally
             IO.File.Delete(strFile)
@@ -148,8 +157,16 @@ Public Class CommandTests
 
     <Fact>
     Public Sub ErrorCodesShowsWhatTheFaultCodesMean()
-        Dim strBoxes = Answering(Sub() Main.mnuErrCodes.PerformClick(), "Ok")
+        Dim iRight As Integer, iWidth As Integer
+        Dim strBoxes = Answering(Sub() Main.mnuErrCodes.PerformClick(),
+            New Action(Of Form)(Sub(frm)
+                                    iRight = CType(frm, prgAccuStep.frmErrCodes).lblErrCodes.Right
+                                    iWidth = frm.ClientSize.Width
+                                    Press(frm, "Ok")
+                                End Sub))
         Assert.StartsWith("Error Codes: ER (error code)", strBoxes)
+        ' Every line is read whole: the label, as wide as its longest line, ends inside the form.
+        Assert.InRange(iRight, 1, iWidth)
     End Sub
 
     <Fact>
@@ -226,19 +243,23 @@ Public Class CommandTests
             Assert.True(Main.tabMain.TabPages.Contains(Main.tpgFactory))
             Assert.Equal("AS17-0001", Main.txtPNft.Text)
 
+            Dim fraFactory = {Main.fraOptionSet, Main.fraENCft, Main.fraPNft, Main.fraSNft, Main.fraPWMft}
+            Assert.DoesNotContain(fraFactory, Function(fra) fra.Enabled)
             Main.txtUnlock.Text = "1234"
             ClickOn(Main.cmdUnLock)
             Assert.Equal(Color.Red, Main.txtUnlock.ForeColor)
+            Assert.DoesNotContain(fraFactory, Function(fra) fra.Enabled)
             Main.txtUnlock.Text = "51200"
             ClickOn(Main.cmdUnLock)
             Assert.Equal(Color.Blue, Main.txtUnlock.ForeColor)
+            Assert.All(fraFactory, Sub(fra) Assert.True(Shown(fra) And fra.Enabled))
 
             Main.txtOpt2.Text = "7"
             Main.txtENClineFT.Text = "500"
             Main.txtPNft.Text = "AS17-0099"
             Main.txtSNft.Text = "110150077"
             Main.txtFRQft.Text = "30"
-            For Each fra In {Main.fraOptionSet, Main.fraENCft, Main.fraPNft, Main.fraSNft, Main.fraPWMft}
+            For Each fra In fraFactory
                 Assert.Equal(Color.Blue, fra.ForeColor)
             Next
             Dim iFrom = DriveLog().Length
@@ -252,7 +273,7 @@ Public Class CommandTests
             Assert.Equal("110150077", DriveValue("SN"))
             Assert.Equal("500", DriveValue("EL"))
             Assert.Equal("255,95,30,4", DriveValue("PW"))
-            For Each fra In {Main.fraOptionSet, Main.fraENCft, Main.fraPNft, Main.fraSNft, Main.fraPWMft}
+            For Each fra In fraFactory
                 Assert.Equal(Color.Black, fra.ForeColor)
             Next
         Finally

@@ -30,6 +30,10 @@ Public Class SetTests
         Assert.Equal(Color.Blue, Main.fraAO.ForeColor)
         Main.chkAO2.Checked = False
         Assert.Equal(Color.Black, Main.fraAO.ForeColor)
+        Main.txtDN.Text = "B"
+        Assert.Equal(Color.Blue, Main.txtDN.ForeColor)
+        Main.txtDN.Text = "A"
+        Assert.Equal(Color.Black, Main.txtDN.ForeColor)
     End Sub
 
     <Fact>
