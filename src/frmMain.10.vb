@@ -8,8 +8,8 @@ Partial Public Class frmMain
     ''' Every setting whose control ForeColor is Blue counts as changed and is sent as "XX=value"
     ''' plus iMsgTerm, followed by a 150 ms wait. A result of Black from VerifyWrite means the
     ''' device took the value, and only then is the stored copy updated. Error status is read before
-    ''' and after the writes. Any exception ends the writes at that point, yet the progress bar
-    ''' still finishes at 100.
+    ''' and after the writes. Any exception ends the writes at that point and is shown; the progress
+    ''' bar still finishes at 100, in red.
     ''' </summary>
     Public Sub WriteSettings()
         ' This value is passed to every VerifyWrite in this method. It is recomputed from EM
@@ -130,8 +130,8 @@ Partial Public Class frmMain
                 txtDN.ForeColor = VerifyWrite("DN=", blnAskifWrite2Device)
                 ' DN is the only field stored when the result equals clrVerifyCOL, not Black.
                 ' strDNnew must hold a number, which is turned into a character: for example "65"
-                ' becomes "A". A non-numeric strDNnew throws, the empty Catch swallows it, and
-                ' every write after DN in this method is skipped.
+                ' becomes "A". A non-numeric strDNnew throws, the Catch shows it, and every write
+                ' after DN in this method is skipped.
                 If txtDN.ForeColor = clrVerifyCOL Then
                     strDN = Chr(CType(strDNnew, Int32))
                 End If
@@ -173,7 +173,7 @@ Partial Public Class frmMain
                 serWrite("ES=" & Format(iESnew, "") & Chr(iMsgTerm))
                 msDelay(150)
                 fraES.ForeColor = VerifyWrite("ES=", blnAskifWrite2Device)
-                If fraES.ForeColor = Color.Blue Then
+                If fraES.ForeColor = Color.Black Then
                     iES = iESnew
                 End If
             End If
@@ -732,11 +732,13 @@ Partial Public Class frmMain
             End If
 
         Catch write_error As Exception
+            MsgBox(write_error.ToString)
+            ssbProgBar.ForeColor = Color.Red
         End Try
         ' This runs after the Try block, so it is reached even when a write threw partway through
-        ' the list.
+        ' the list; the bar then stays red.
         ssbProgBar.Value = 100
-        ssbProgBar.ForeColor = Color.Green
+        If ssbProgBar.ForeColor <> Color.Red Then ssbProgBar.ForeColor = Color.Green
         ' The delayed hide of the bar applies only when blnRecallOnSet is False. blnHideProgBar is
         ' set and tUsageTimer is started with a 3000 ms interval.
         If blnRecallOnSet = False Then

@@ -625,14 +625,15 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
+            ssbProgBar.ForeColor = Color.Red
         End Try
 
-        ' Reached after the Try block whether or not it threw. The empty Catch means any exception
-        ' (for example from Asc on an empty DN value) skips every remaining parameter and the
-        ' final error read, yet the bar still ends at 100 in green.
+        ' Reached after the Try block whether or not it threw. Any exception (for example from Asc
+        ' on an empty DN value) is shown and skips every remaining parameter and the final error
+        ' read; the bar then ends at 100 in red.
         ssbProgBar.Value = 100
-        ssbProgBar.ForeColor = Color.Green
+        If ssbProgBar.ForeColor <> Color.Red Then ssbProgBar.ForeColor = Color.Green
         ' Cleared and disabled even after a failed run, so the restore can't be started again from
         ' this control.
         radRestoPrev.Enabled = False

@@ -222,11 +222,13 @@ SendError:
         Catch ex As Exception
             'exit nicly on error
             MsgBox(ex.ToString)
+            FileClose()
+            strTrashed = True
 
         End Try
 
-        ' strTrashed holds only the outcome of the last line sent. A line that was rejected and
-        ' then accepted still ends with 0.
+        ' strTrashed holds only the outcome of the last line sent, or True after an error. A line
+        ' that was rejected and then accepted still ends with 0.
         If strTrashed = True Then
             DownloadApp = 1
             ssbProgBar.ForeColor = Color.Red
@@ -243,10 +245,9 @@ SendError:
             'hide the factory tab
             tabMain.TabPages.Remove(tpgFactory)
 
-            ' These paths are relative, so they are resolved against the current directory, not
-            ' the program folder.
-            Image1 = Image.FromFile("NET10A.ICO")
-            Image2 = Image.FromFile("NET10B.ICO")
+            ' The icons are loaded from the program folder, whatever the current directory is.
+            Image1 = Image.FromFile(IO.Path.Combine(Application.StartupPath, "NET10A.ICO"))
+            Image2 = Image.FromFile(IO.Path.Combine(Application.StartupPath, "NET10B.ICO"))
 
             'add ALL the avalable ports to the combo box
             For iCNTR As Integer = 0 To My.Computer.Ports.SerialPortNames.Count - 1

@@ -3,16 +3,6 @@ Imports prgAccuStep.modAccuStep
 ''' <summary>Choosing, downloading and loading the drive's application.</summary>
 Public Class AppTests
 
-    ' The program downloads the HEX file beside itself (Application.StartupPath). Under the test
-    ' host that is the host's folder, so the placeholder files the build puts beside
-    ' prgAccuStep.exe are copied there too.
-    Public Sub New()
-        For Each strHex In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.hex")
-            Dim strTo = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(strHex))
-            If Not IO.File.Exists(strTo) OrElse IO.File.ReadAllText(strTo) <> IO.File.ReadAllText(strHex) Then IO.File.Copy(strHex, strTo, True)
-        Next
-    End Sub
-
     <Fact>
     Public Sub OtherApplicationIsDownloadedOnYesInTheDownLoadWindow()
         Connect("ASM")
@@ -131,6 +121,19 @@ Public Class AppTests
         Assert.DoesNotContain(":0536F800", strLog)
         Assert.Equal("Status: Download Failed", Main.lblDLstatus.Text)
         Assert.True(Main.cmdRecall.Enabled)
+
+        ' An application file missing beside the program fails the download too.
+        Dim strASV = IO.Path.Combine(Application.StartupPath, strASVappname)
+        IO.File.Move(strASV, strASV & ".away")
+        Try
+            Connect("ASM")
+            strBoxes = Answering(Sub() Pick(Main.radASVapp), "Yes")
+            Assert.Contains("FileNotFoundException", strBoxes)
+            Assert.Contains("Error: Application Download Failed!", strBoxes)
+            Assert.Equal("Status: Download Failed", Main.lblDLstatus.Text)
+        Finally
+            IO.File.Move(strASV & ".away", strASV)
+        End Try
     End Sub
 
     ' Clicks an application's radio button as a user does; one left checked by an earlier test is

@@ -331,14 +331,15 @@ Public Class CommandTests
     <Fact>
     Public Sub ExitSavesTheSettingsAndEndsTheProgram()
         ' End ends the process, so the program runs as its own process, on an X display of its
-        ' own (so the keys reach no other window), with a HOME of its own for My.Settings.
+        ' own (so the keys reach no other window), with a HOME of its own for My.Settings, started
+        ' from that HOME: away from its own folder it still starts without a box.
         Dim strHome = IO.Path.Combine(IO.Path.GetTempPath(), "misc-home-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(strHome)
         Dim xvfb = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1024x768x24") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim prg As Process = Nothing
         Try
             Dim strDisplay = ":" & xvfb.StandardOutput.ReadLine().Trim()
-            Dim psi As New ProcessStartInfo("mono", "prgAccuStep.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+            Dim psi As New ProcessStartInfo("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prgAccuStep.exe")) With {.UseShellExecute = False, .WorkingDirectory = strHome}
             psi.EnvironmentVariables("HOME") = strHome
             psi.EnvironmentVariables("DISPLAY") = strDisplay
             psi.EnvironmentVariables.Remove("XDG_DATA_HOME")

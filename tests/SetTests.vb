@@ -234,6 +234,34 @@ Public Class SetTests
         Assert.Equal("", Answering(Sub() ClickOn(Main.cmdSet)))
         Dim strNames = Sent(iFrom).Where(Function(c) c.Contains("=")).Select(Function(c) c.Split("="c)(0))
         Assert.Equal(strWritten, String.Join(" ", strNames.OrderBy(Function(n) n, StringComparer.Ordinal)))
+        If strApp = "ASV" Then
+            ' The written ES is the drive's now: going back to the old one is a change again.
+            Main.radES1.Checked = True
+            Assert.Equal(Color.Blue, Main.fraES.ForeColor)
+        End If
+    End Sub
+
+    ' A write that fails partway (here party mode, sent while the status bar has disconnected the
+    ' port) is shown in a box, and Set's bar ends red.
+    <Fact>
+    Public Sub WriteFailingPartwayIsShownAndTheBarEndsRed()
+        Connect("ASM")
+        Recall()
+        Check(Main.mnuRCLdisable, True)
+        Main.radPYenb.Checked = True
+        Assert.Equal("", Answering(Sub() ClickOn(Main.cmdSet)))
+        Main.radPYdis.Checked = True
+        Assert.Equal("", Answering(Sub() ClickOn(Main.cmdSet)))
+        Assert.Equal("0", DriveValue("PY"))
+        Assert.Equal(Color.Green, Main.ssbProgBar.ForeColor)
+        Main.tsslblComStat.PerformClick()
+        Assert.False(Main.SerialPort1.IsOpen)
+
+        Main.radRestoPrev.PerformClick()
+        Assert.Contains("InvalidOperationException", Answering(Sub() ClickOn(Main.cmdRestore)))
+        Main.radPYenb.Checked = True
+        Assert.Contains("InvalidOperationException", Answering(Sub() ClickOn(Main.cmdSet)))
+        Assert.Equal(Color.Red, Main.ssbProgBar.ForeColor)
     End Sub
 
     <Theory>

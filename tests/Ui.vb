@@ -8,10 +8,17 @@ Public Module Ui
     ' DRIVE_PORT lets two checkouts test side by side; never /dev/ttyS0, this machine's console.
     Public ReadOnly DrivePort As String = If(Environment.GetEnvironmentVariable("DRIVE_PORT"), "/dev/ttyACM0")
 
+    ' The program loads its icons and downloads the HEX files from beside itself
+    ' (Application.StartupPath). Under the test host that is the host's folder, so the placeholder
+    ' files the build puts beside prgAccuStep.exe are copied there too, before the form loads.
     Public ReadOnly Property Main As prgAccuStep.frmMain
         Get
             Dim frm = prgAccuStep.My.MyProject.Forms.frmMain
             If Not frm.Visible Then
+                For Each strFile In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory).Where(Function(f) f.EndsWith(".hex") Or f.EndsWith(".ICO"))
+                    Dim strTo = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(strFile))
+                    If Not IO.File.Exists(strTo) OrElse Not IO.File.ReadAllBytes(strTo).SequenceEqual(IO.File.ReadAllBytes(strFile)) Then IO.File.Copy(strFile, strTo, True)
+                Next
                 frm.Show()
                 Application.DoEvents()
             End If
