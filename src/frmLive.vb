@@ -28,7 +28,7 @@ Public Class frmLive
         tPoll.Enabled = False
         frmMain.serWrite("PR LL" & Chr(iMsgTerm))
         msDelay(150)
-        Dim strLL As String = frmMain.SendToScript(frmMain.serRead(), "PR LL", False)
+        Dim strLL As String = frmMain.StripPrompt(frmMain.serRead(), "PR LL", False)
         If IsNumeric(strLL) Then
             lstTimes.Add(Now)
             lstValues.Add(Val(strLL))

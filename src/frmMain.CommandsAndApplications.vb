@@ -663,7 +663,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub mnuComTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuComTests.Click
         Dim strApp As String = DetectApp(True)
-        MsgBox("Application: " & strApp & vbCrLf & "Version: " & strCurAppVer & vbCrLf & "Reply: " & strSend2ScptDbg, _
+        MsgBox("Application: " & strApp & vbCrLf & "Version: " & strCurAppVer & vbCrLf & "Reply: " & strLastReply, _
             MsgBoxStyle.Information, "Communication Tests")
     End Sub
     Private Sub tUsageTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUsageTimer.Tick

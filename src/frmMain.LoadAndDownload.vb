@@ -35,12 +35,12 @@ Partial Public Class frmMain
             'get and display and store the app being run in memory
             'PR VR\r
             msDelay(50)
-            ' Captured before the request so SendToScript sees the mode that was in effect when
+            ' Captured before the request so StripPrompt sees the mode that was in effect when
             ' "PR VR" was sent.
             blnPartyReply = blnParty
             serWrite("PR VR" & Chr(iMsgTerm))
             msDelay(150)
-            strRet = SendToScript(serRead(), "PR VR", blnPartyReply)
+            strRet = StripPrompt(serRead(), "PR VR", blnPartyReply)
             fraModes.Text = strRet
             ' Keeps everything after the first four characters. A reply shorter than four
             ' characters makes Right throw, which leads to the "ERR" result.
@@ -63,7 +63,7 @@ Partial Public Class frmMain
 
     'download mot vendor approved appilcaitons
     Private Function DownloadApp(Optional ByVal blnIsUser As Boolean = False) As Short
-        Dim strTrashed As Boolean
+        Dim blnTrashed As Boolean
 
         Dim strRE1 As String
         Dim strRE2 As String
@@ -79,7 +79,7 @@ Partial Public Class frmMain
 
         Dim iLinesSent As Integer
         Dim sngPercent As Single
-        Dim tmpLines As Integer
+        Dim iRejections As Integer
         strRE1 = ""
         strRE2 = ""
         strRLC = ""
@@ -142,7 +142,7 @@ SendLine:
                 ' Xoff, Ack, Xon and "131511" is Xoff, Nak, Xon.
                 Do Until strRLC = "130611" Or strRLC = "131511" Or Microsoft.VisualBasic.Timer - sngStartElap > 3
                     'into the infinate unknow... we hope we see these above
-                    strRLC = SendToScript(":" & serRead(), strData, False)
+                    strRLC = StripPrompt(":" & serRead(), strData, False)
                     ' Each reply character becomes two hex digits, so Chr(&H6) gives "06". Only
                     ' the first, second and last characters are kept, so any middle characters of
                     ' a longer reply are ignored.
@@ -162,31 +162,31 @@ SendLine:
                         strRE2 = Strings.Right(strRLC, 2)
                         strRLC = Strings.Left(strRLC, 2)
                         frmDownloadApp.txtResults.Text = frmDownloadApp.txtResults.Text & strRLC & ":" & strRE1 & ":" & strRE2 & vbCrLf
-                        strTrashed = False
+                        blnTrashed = False
 
                     Case "131511"
                         strRE1 = Mid(strRLC, 3, 2)
                         strRE2 = Strings.Right(strRLC, 2)
                         strRLC = Strings.Left(strRLC, 2)
                         frmDownloadApp.txtResults.Text = frmDownloadApp.txtResults.Text & strRLC & ":" & strRE1 & ":" & strRE2 & vbCrLf
-                        strTrashed = True
+                        blnTrashed = True
 
-                        ' tmpLines is never reset, so it counts rejections across the whole file,
+                        ' iRejections is never reset, so it counts rejections across the whole file,
                         ' not per line.
-                        tmpLines = tmpLines + 1
+                        iRejections = iRejections + 1
                         msDelay(10)
                     Case Else
-                        strTrashed = True
-                        tmpLines = tmpLines + 1
+                        blnTrashed = True
+                        iRejections = iRejections + 1
                         frmDownloadApp.txtResults.Text = frmDownloadApp.txtResults.Text & strRLC & ": TRASHED " & vbCrLf
                 End Select
 
-                If strTrashed = True Then
+                If blnTrashed = True Then
                     ssbProgBar.ForeColor = Color.Red
                     frmDownloadApp.txtResults.Text = frmDownloadApp.txtResults.Text & vbCrLf
                     ' After 10 rejections in total the download stops at SendError. Otherwise the
                     ' same line is sent again without reading the next one.
-                    If tmpLines >= 10 Then
+                    If iRejections >= 10 Then
                         GoTo SendError
                     Else
                         GoTo SendLine
@@ -223,13 +223,13 @@ SendError:
             'exit nicly on error
             MsgBox(ex.ToString)
             FileClose()
-            strTrashed = True
+            blnTrashed = True
 
         End Try
 
-        ' strTrashed holds only the outcome of the last line sent, or True after an error. A line
+        ' blnTrashed holds only the outcome of the last line sent, or True after an error. A line
         ' that was rejected and then accepted still ends with 0.
-        If strTrashed = True Then
+        If blnTrashed = True Then
             DownloadApp = 1
             ssbProgBar.ForeColor = Color.Red
         Else

@@ -10,7 +10,7 @@ Partial Public Class frmMain
         msDelay(50)
         serWrite("PR ER" & Chr(iMsgTerm))
         msDelay(150)
-        txtER.Text = SendToScript(serRead(), "PR ER", False)
+        txtER.Text = StripPrompt(serRead(), "PR ER", False)
     End Sub
 
     Private Sub cmdSL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSL.Click

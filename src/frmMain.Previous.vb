@@ -23,7 +23,7 @@ Partial Public Class frmMain
             serWrite("PR ER" & Chr(iMsgTerm))
             ' Every write is followed by a fixed msDelay, and the reply is read only after it.
             msDelay(150)
-            txtER.Text = SendToScript(serRead(), "PR ER", False)
+            txtER.Text = StripPrompt(serRead(), "PR ER", False)
             ' Val gives 0 for empty or non-numeric text, so an unreadable reply counts as no error
             ' and the fault frame stays as it was.
             If Val(txtER.Text) <> 0 Then
@@ -618,7 +618,7 @@ Partial Public Class frmMain
             ' routine only shows the frame and never hides it.
             serWrite("PR ER" & Chr(iMsgTerm))
             msDelay(150)
-            txtER.Text = SendToScript(serRead(), "PR ER", False)
+            txtER.Text = StripPrompt(serRead(), "PR ER", False)
             If Val(txtER.Text) <> 0 Then
                 fraError.Visible = True
                 mnuFaultFrame.Checked = True

@@ -5,7 +5,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Reads every parameter from the drive in a fixed order and fills the settings form. Each
     ''' query sends "PR" plus the mnemonic and iMsgTerm, waits 150 ms, then parses the reply with
-    ''' SendToScript. Any conversion or control-range failure jumps to the Catch, and the remaining
+    ''' StripPrompt. Any conversion or control-range failure jumps to the Catch, and the remaining
     ''' parameters are not read.
     ''' </summary>
     Public Sub Recall()
@@ -116,7 +116,7 @@ Partial Public Class frmMain
                 serWrite("PR PW" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                strPW = SendToScript(serRead(), "PR PW", blnParty)
+                strPW = StripPrompt(serRead(), "PR PW", blnParty)
 
                 ' A PW reply shorter than 7 characters is handled as no PWM set. The PWM frame is
                 ' disabled, the motor tab is removed, and ER=0 is written before continuing.
@@ -158,7 +158,7 @@ Partial Public Class frmMain
             fraEM.ForeColor = Color.Black
             ' Only replies "0" to "4" are accepted, each indexing strEMarray directly. Anything
             ' else turns the text red and leaves iEM and the spinner at their previous values.
-            Select Case SendToScript(serRead(), "PR EM", blnParty)
+            Select Case StripPrompt(serRead(), "PR EM", blnParty)
                 Case "0"
                     txtEM.Text = strEMarray(0)
                     iEM = 0
@@ -194,7 +194,7 @@ Partial Public Class frmMain
             msDelay(wait)
             ' Reply codes map to positions 1 to 5 of strBDarray and nupdnBD; position 0 is never
             ' set here. An unknown code only turns the text red.
-            Select Case SendToScript(serRead(), "PR BD", blnParty)
+            Select Case StripPrompt(serRead(), "PR BD", blnParty)
                 Case "48"
                     txtBD.Text = strBDarray(1)
                     intBD = 48
@@ -229,7 +229,7 @@ Partial Public Class frmMain
             wait = 150
             msDelay(wait)
             txtDN.ForeColor = Color.Black
-            Dim sDN As String = SendToScript(serRead(), "PR DN", blnParty)
+            Dim sDN As String = StripPrompt(serRead(), "PR DN", blnParty)
 
             ' DN is the only reply checked before conversion, and it serves as the communication
             ' test. Later replies are converted with CInt unchecked, so bad data there ends in the
@@ -254,20 +254,20 @@ Partial Public Class frmMain
             wait = 150
             msDelay(wait)
             txtPartNo.ForeColor = Color.Black
-            txtPartNo.Text = SendToScript(serRead(), "PR PN", False)
+            txtPartNo.Text = StripPrompt(serRead(), "PR PN", False)
             strPN = txtPartNo.Text
             '------------------------------------------------------------------------------------ SN
             serWrite("PR SN" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
             txtSerNo.ForeColor = Color.Black
-            txtSerNo.Text = SendToScript(serRead(), "PR SN", False)
+            txtSerNo.Text = StripPrompt(serRead(), "PR SN", False)
             strSN = txtSerNo.Text
             '------------------------------------------------------------------------------------ PY
             serWrite("PR PY" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iPY = CInt(SendToScript(serRead(), "PR PY", False))
+            iPY = CInt(StripPrompt(serRead(), "PR PY", False))
 
             ' Values other than 0 and 1 clear both radios and mark the frame red. The same pattern
             ' is used for QD, CE, CK, DG, ES and AM.
@@ -284,7 +284,7 @@ Partial Public Class frmMain
             serWrite("PR QD" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iQD = CInt(SendToScript(serRead(), "PR QD", False))
+            iQD = CInt(StripPrompt(serRead(), "PR QD", False))
 
             If iQD = 0 Then
                 radQDdis.Checked = True
@@ -299,7 +299,7 @@ Partial Public Class frmMain
             serWrite("PR CE" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iCE = CInt(SendToScript(serRead(), "PR CE", False))
+            iCE = CInt(StripPrompt(serRead(), "PR CE", False))
 
             If iCE = 0 Then
                 radCntCdis.Checked = True
@@ -317,7 +317,7 @@ Partial Public Class frmMain
             serWrite("PR CK" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iCK = CInt(SendToScript(serRead(), "PR CK", False))
+            iCK = CInt(StripPrompt(serRead(), "PR CK", False))
 
             If iCK = 0 Then
                 radCKoff.Checked = True
@@ -341,7 +341,7 @@ Partial Public Class frmMain
             serWrite("PR DG" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iDG = CInt(SendToScript(serRead(), "PR DG", False))
+            iDG = CInt(StripPrompt(serRead(), "PR DG", False))
 
             ' DG is inverted compared with PY and QD: 0 selects the enable radio and 1 selects the
             ' disable radio.
@@ -359,7 +359,7 @@ Partial Public Class frmMain
                 serWrite("PR ES" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iES = CInt(SendToScript(serRead(), "PR ES", False))
+                iES = CInt(StripPrompt(serRead(), "PR ES", False))
 
                 If iES = 0 Then
                     radES0.Checked = True
@@ -385,7 +385,7 @@ Partial Public Class frmMain
                 serWrite("PR RC" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iRC = CInt(SendToScript(serRead(), "PR RC", False))
+                iRC = CInt(StripPrompt(serRead(), "PR RC", False))
                 ' Passing through Maximum makes the next assignment a change, so ValueChanged
                 ' fires even when the drive reports the value already shown, unless that value is
                 ' Maximum itself. A reply outside Minimum to Maximum throws and ends the read.
@@ -398,7 +398,7 @@ Partial Public Class frmMain
                 serWrite("PR HC" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iHC = CInt(SendToScript(serRead(), "PR HC", False))
+                iHC = CInt(StripPrompt(serRead(), "PR HC", False))
                 nupdnHC.Value = nupdnHC.Maximum
                 nupdnHC.Value = iHC
                 txtHC.ForeColor = Color.Black
@@ -408,7 +408,7 @@ Partial Public Class frmMain
                 serWrite("PR HT" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intHT = SendToScript(serRead(), "PR HT", False)
+                intHT = StripPrompt(serRead(), "PR HT", False)
                 nupdnHT.Value = nupdnHT.Maximum
                 nupdnHT.Value = intHT
                 txtHT.ForeColor = Color.Black
@@ -417,7 +417,7 @@ Partial Public Class frmMain
             serWrite("PR MS" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iMSEL = CInt(SendToScript(serRead(), "PR MS", False))
+            iMSEL = CInt(StripPrompt(serRead(), "PR MS", False))
             ' MSELlookUPtbl converts the raw MS value to a spinner position. Positions above 19
             ' are reported as "Error"; only the upper bound is checked.
             Dim iMSELpos As Integer = MSELlookUPtbl(iMSEL)
@@ -434,7 +434,7 @@ Partial Public Class frmMain
             serWrite("PR DE" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iDE = CInt(SendToScript(serRead(), "PR DE", False))
+            iDE = CInt(StripPrompt(serRead(), "PR DE", False))
             ' Bit 0 of DE selects the enable radio and bit 1 sets the text. For example, DE = 3
             ' gives the enable radio and "Enabled", while DE = 2 gives the disable radio and
             ' "Enabled".
@@ -459,7 +459,7 @@ Partial Public Class frmMain
                 serWrite("PR A" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intA = SendToScript(serRead(), "PR A", False)
+                intA = StripPrompt(serRead(), "PR A", False)
                 nupdnA.Value = nupdnA.Maximum
                 nupdnA.Value = intA
                 txtA.ForeColor = Color.Black
@@ -467,7 +467,7 @@ Partial Public Class frmMain
                 serWrite("PR D" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intD = SendToScript(serRead(), "PR D", False)
+                intD = StripPrompt(serRead(), "PR D", False)
                 nupdnD.Value = nupdnD.Maximum
                 nupdnD.Value = intD
                 txtD.ForeColor = Color.Black
@@ -475,7 +475,7 @@ Partial Public Class frmMain
                 serWrite("PR MT" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                u16MT = CInt(SendToScript(serRead(), "PR MT", False))
+                u16MT = CInt(StripPrompt(serRead(), "PR MT", False))
                 nupdnMT.Value = nupdnMT.Maximum
                 nupdnMT.Value = u16MT
                 txtMT.ForeColor = Color.Black
@@ -483,7 +483,7 @@ Partial Public Class frmMain
                 serWrite("PR VI" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intVI = SendToScript(serRead(), "PR VI", False)
+                intVI = StripPrompt(serRead(), "PR VI", False)
                 nupdnVI.Value = nupdnVI.Maximum
                 nupdnVI.Value = intVI
                 txtVI.ForeColor = Color.Black
@@ -491,7 +491,7 @@ Partial Public Class frmMain
                 serWrite("PR VM" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intVM = SendToScript(serRead(), "PR VM", False)
+                intVM = StripPrompt(serRead(), "PR VM", False)
                 nupdnVM.Value = nupdnVM.Maximum
                 nupdnVM.Value = intVM
                 txtVM.ForeColor = Color.Black
@@ -499,19 +499,19 @@ Partial Public Class frmMain
                 serWrite("PR V" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intV = SendToScript(serRead(), "PR V", False)
+                intV = StripPrompt(serRead(), "PR V", False)
                 txtV.Text = intV.ToString
                 '------------------------------------------------------------------------------------ MV
                 serWrite("PR MV" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iMV = CInt(SendToScript(serRead(), "PR MV", False))
+                iMV = CInt(StripPrompt(serRead(), "PR MV", False))
                 txtMV.Text = iMV.ToString
                 '------------------------------------------------------------------------------------ VC
                 serWrite("PR VC" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iVC = CInt(SendToScript(serRead(), "PR VC", False))
+                iVC = CInt(StripPrompt(serRead(), "PR VC", False))
                 txtVC.Text = iVC.ToString
                 '------------------------------------------------------------------------------------
             End If
@@ -519,7 +519,7 @@ Partial Public Class frmMain
             serWrite("PR FE" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iFE = CInt(SendToScript(serRead(), "PR FE", False))
+            iFE = CInt(StripPrompt(serRead(), "PR FE", False))
             nupdnFE.Value = nupdnFE.Maximum
             nupdnFE.Value = iFE
             txtFE.ForeColor = Color.Black
@@ -527,7 +527,7 @@ Partial Public Class frmMain
             serWrite("PR FM" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iFM = CInt(SendToScript(serRead(), "PR FM", False))
+            iFM = CInt(StripPrompt(serRead(), "PR FM", False))
             ' Unlike most spinners, FM is set directly without passing through Maximum, so an
             ' unchanged value raises no ValueChanged.
             nupdnFM.Value = iFM
@@ -537,14 +537,14 @@ Partial Public Class frmMain
                 serWrite("PR CM" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iCM = CInt(SendToScript(serRead(), "PR CM", False))
+                iCM = CInt(StripPrompt(serRead(), "PR CM", False))
                 nupdnCM.Value = iCM
                 txtCM.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("PR CI" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iCI = CInt(SendToScript(serRead(), "PR CI", False))
+                iCI = CInt(StripPrompt(serRead(), "PR CI", False))
                 ' Each checkbox Tag serves as its bit mask in CI; a nonzero AND result checks the
                 ' box. For example, CI = 3 with Tag 2 gives True.
                 chkCI1.Checked = iCI And chkCI1.Tag
@@ -555,21 +555,21 @@ Partial Public Class frmMain
                 serWrite("PR ID" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iID = CInt(SendToScript(serRead(), "PR ID", False))
+                iID = CInt(StripPrompt(serRead(), "PR ID", False))
                 nupdnID.Value = iID
                 txtID.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("PR DD" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iDD = CInt(SendToScript(serRead(), "PR DD", False))
+                iDD = CInt(StripPrompt(serRead(), "PR DD", False))
                 nupdnDD.Value = iDD
                 txtDD.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("PR SD" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iSD = CInt(SendToScript(serRead(), "PR SD", False))
+                iSD = CInt(StripPrompt(serRead(), "PR SD", False))
                 nupdnSD.Value = iSD
                 txtSD.ForeColor = Color.Black
             End If
@@ -581,7 +581,7 @@ Partial Public Class frmMain
                     serWrite("PR CW" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    iCW = CInt(SendToScript(serRead(), "PR CW", False))
+                    iCW = CInt(StripPrompt(serRead(), "PR CW", False))
                     nupdnCW.Value = iCW
                     txtCW.ForeColor = Color.Black
                 End If
@@ -589,7 +589,7 @@ Partial Public Class frmMain
                 serWrite("PR IT" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                txtIT.Text = SendToScript(serRead(), "PR IT", False)
+                txtIT.Text = StripPrompt(serRead(), "PR IT", False)
                 ' A nonzero IT shows the fault frame and ticks its menu item. ER does the same at
                 ' the end of the read.
                 If Val(txtIT.Text) <> 0 Then
@@ -601,7 +601,7 @@ Partial Public Class frmMain
             serWrite("PR AO" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iAttOutval = SendToScript(serRead(), "PR AO", False)
+            iAttOutval = StripPrompt(serRead(), "PR AO", False)
             fraAO.Text = "Attention Output  (" & Format$(iAttOutval) & ")"
 
             ' BuildAttnOut works from the numeric AO value, and intAO keeps the same value for
@@ -619,7 +619,7 @@ Partial Public Class frmMain
                 serWrite("PR SP" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iSP = CInt(SendToScript(serRead(), "PR SP", False))
+                iSP = CInt(StripPrompt(serRead(), "PR SP", False))
                 nupdnSP.Value = iSP
                 txtSP.ForeColor = Color.Black
             End If
@@ -628,14 +628,14 @@ Partial Public Class frmMain
             serWrite("PR AS" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iAS = CInt(SendToScript(serRead(), "PR AS", False))
+            iAS = CInt(StripPrompt(serRead(), "PR AS", False))
             nupdnAS.Value = iAS
             txtAS.ForeColor = Color.Black
             '------------------------------------------------------------------------------------ EL
             serWrite("PR EL" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iEL = CInt(SendToScript(serRead(), "PR EL", False))
+            iEL = CInt(StripPrompt(serRead(), "PR EL", False))
             ' EncLookUPtble converts the raw EL value to a spinner position, and positions above 8
             ' show "Error". iEL keeps the raw value, which factory mode displays.
             Dim iELpos As Integer = EncLookUPtble(iEL)
@@ -653,7 +653,7 @@ Partial Public Class frmMain
                     serWrite("PR CA" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    iCA = CInt(SendToScript(serRead(), "PR CA", False))
+                    iCA = CInt(StripPrompt(serRead(), "PR CA", False))
                     nupdnCA.Value = nupdnCA.Maximum
                     nupdnCA.Value = iCA
                     txtCA.ForeColor = Color.Black
@@ -661,7 +661,7 @@ Partial Public Class frmMain
                     serWrite("PR CA" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    Dim sCA As String = SendToScript(serRead(), "PR CA", False)
+                    Dim sCA As String = StripPrompt(serRead(), "PR CA", False)
                     ' In two-argument mode, only the first and last characters are used, so each
                     ' argument must be one digit. A reply of "2 4" gives 2 and 4; a one-character
                     ' reply gives the same value to both.
@@ -678,7 +678,7 @@ Partial Public Class frmMain
                 serWrite("PR CC" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iCC = CInt(SendToScript(serRead(), "PR CC", False))
+                iCC = CInt(StripPrompt(serRead(), "PR CC", False))
                 nupdnCC.Value = nupdnCC.Maximum
                 nupdnCC.Value = iCC
                 txtCC.ForeColor = Color.Black
@@ -686,7 +686,7 @@ Partial Public Class frmMain
                 serWrite("PR CT" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                u16CT = CInt(SendToScript(serRead(), "PR CT", False))
+                u16CT = CInt(StripPrompt(serRead(), "PR CT", False))
                 nupdnCT.Value = nupdnCT.Maximum
                 nupdnCT.Value = u16CT
                 txtCT.ForeColor = Color.Black
@@ -694,21 +694,21 @@ Partial Public Class frmMain
                 serWrite("PR CB" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iCB = CInt(SendToScript(serRead(), "PR CB", False))
+                iCB = CInt(StripPrompt(serRead(), "PR CB", False))
                 nupdnCB.Value = iCB
                 txtCB.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ LL
                 serWrite("PR LL" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intLL = SendToScript(serRead(), "PR LL", False)
+                intLL = StripPrompt(serRead(), "PR LL", False)
                 txtLL.Text = Format$(intLL)
                 txtLL.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ LD
                 serWrite("PR LD" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intLD = SendToScript(serRead(), "PR LD", False)
+                intLD = StripPrompt(serRead(), "PR LD", False)
                 nupdnLD.Value = nupdnLD.Maximum
                 nupdnLD.Value = intLD
                 txtLD.ForeColor = Color.Black
@@ -716,7 +716,7 @@ Partial Public Class frmMain
                 serWrite("PR LG" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                intLG = SendToScript(serRead(), "PR LG", False)
+                intLG = StripPrompt(serRead(), "PR LG", False)
                 nupdnLG.Value = nupdnLG.Maximum
                 nupdnLG.Value = intLG
                 txtLG.ForeColor = Color.Black
@@ -725,7 +725,7 @@ Partial Public Class frmMain
                     serWrite("PR MU" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    strMU = SendToScript(serRead(), "PR MU", False)
+                    strMU = StripPrompt(serRead(), "PR MU", False)
                     nupdnMU.Value = CInt(strMU)
                     txtMU.ForeColor = Color.Black
                     chkMU.Enabled = False
@@ -733,7 +733,7 @@ Partial Public Class frmMain
                     serWrite("PR MF" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    intMF = SendToScript(serRead(), "PR MF", False)
+                    intMF = StripPrompt(serRead(), "PR MF", False)
                     nupdnMF.Value = nupdnMF.Maximum
                     nupdnMF.Value = intMF
                     txtMF.ForeColor = Color.Black
@@ -742,7 +742,7 @@ Partial Public Class frmMain
                         serWrite("PR SS" & Chr(iMsgTerm))
                         wait = 150
                         msDelay(wait)
-                        iSS = CInt(SendToScript(serRead(), "PR SS", False))
+                        iSS = CInt(StripPrompt(serRead(), "PR SS", False))
                         nupdnSS.Value = iSS
                         txtSS.ForeColor = Color.Black
                         '------------------------------------------------------------------------------------
@@ -752,7 +752,7 @@ Partial Public Class frmMain
                     serWrite("PR TQ" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    iTQ = SendToScript(serRead(), "PR TQ", False)
+                    iTQ = StripPrompt(serRead(), "PR TQ", False)
                     nupdnTQ.Value = nupdnTQ.Maximum
                     nupdnTQ.Value = CDec(iTQ)
                     txtTQ.ForeColor = Color.Black
@@ -760,7 +760,7 @@ Partial Public Class frmMain
                     serWrite("PR T" & Chr(iMsgTerm))
                     wait = 150
                     msDelay(wait)
-                    iT = SendToScript(serRead(), "PR T", False)
+                    iT = StripPrompt(serRead(), "PR T", False)
                     txtT.Text = Format$(iT)
                     If Not blnCWvalid Then
                         '------------------------------------------------------------------------------------ TS
@@ -769,7 +769,7 @@ Partial Public Class frmMain
                         msDelay(wait)
                         ' The TS value deliberately goes into iSS and nupdnSS, whose label was set
                         ' to "TS" above.
-                        iSS = CInt(SendToScript(serRead(), "PR TS", False))
+                        iSS = CInt(StripPrompt(serRead(), "PR TS", False))
                         nupdnSS.Value = iSS
                         txtSS.ForeColor = Color.Black
                         '------------------------------------------------------------------------------------
@@ -779,7 +779,7 @@ Partial Public Class frmMain
                 serWrite("PR LT" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                u16LT = CInt(SendToScript(serRead(), "PR LT", False))
+                u16LT = CInt(StripPrompt(serRead(), "PR LT", False))
                 nupdnLT.Value = nupdnLT.Maximum
                 nupdnLT.Value = u16LT
                 txtLT.ForeColor = Color.Black
@@ -787,14 +787,14 @@ Partial Public Class frmMain
                 serWrite("PR LR" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iLR = CInt(SendToScript(serRead(), "PR LR", False))
+                iLR = CInt(StripPrompt(serRead(), "PR LR", False))
                 txtLR.Text = Format$(iLR)
             End If
             '------------------------------------------------------------------------------------ ST
             serWrite("PR ST" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            iST = CInt(SendToScript(serRead(), "PR ST", False))
+            iST = CInt(StripPrompt(serRead(), "PR ST", False))
             ' BuildAccuStatus decodes the same ST value that is shown as a number in txtST.
             BuildAccuStatus(iST)
             txtST.Text = Format$(iST)
@@ -805,7 +805,7 @@ Partial Public Class frmMain
                 serWrite("PR AF" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iAF = CInt(SendToScript(serRead(), "PR AF", False))
+                iAF = CInt(StripPrompt(serRead(), "PR AF", False))
                 nupdnAF.Value = nupdnAF.Maximum
                 nupdnAF.Value = iAF
                 txtAF.ForeColor = Color.Black
@@ -813,7 +813,7 @@ Partial Public Class frmMain
                 serWrite("PR AC" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iAC = CInt(SendToScript(serRead(), "PR AC", False))
+                iAC = CInt(StripPrompt(serRead(), "PR AC", False))
                 nupdnAC.Value = nupdnAC.Maximum
                 nupdnAC.Value = iAC
                 txtAC.ForeColor = Color.Black
@@ -821,7 +821,7 @@ Partial Public Class frmMain
                 serWrite("PR AD" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iAD = CInt(SendToScript(serRead(), "PR AD", False))
+                iAD = CInt(StripPrompt(serRead(), "PR AD", False))
                 nupdnAD.Value = nupdnAD.Maximum
                 nupdnAD.Value = iAD
                 txtAD.ForeColor = Color.Black
@@ -829,7 +829,7 @@ Partial Public Class frmMain
                 serWrite("PR AA" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iAA = CInt(SendToScript(serRead(), "PR AA", False))
+                iAA = CInt(StripPrompt(serRead(), "PR AA", False))
                 nupdnAA.Value = nupdnAA.Maximum
                 nupdnAA.Value = iAA
                 txtAA.ForeColor = Color.Black
@@ -837,7 +837,7 @@ Partial Public Class frmMain
                 serWrite("PR AM" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iAM = CInt(SendToScript(serRead(), "PR AM", False))
+                iAM = CInt(StripPrompt(serRead(), "PR AM", False))
 
                 Select Case iAM
                     Case 0
@@ -858,7 +858,7 @@ Partial Public Class frmMain
                 serWrite("PR AI" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iAI = CInt(SendToScript(serRead(), "PR AI", False))
+                iAI = CInt(StripPrompt(serRead(), "PR AI", False))
                 txtAI.Text = iAI.ToString
                 '------------------------------------------------------------------------------------
             End If
@@ -868,7 +868,7 @@ Partial Public Class frmMain
                 serWrite("PR FX" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                iFX = CInt(SendToScript(serRead(), "PR FX", False))
+                iFX = CInt(StripPrompt(serRead(), "PR FX", False))
                 nupdnFX.Value = nupdnFX.Maximum
                 nupdnFX.Value = iFX
                 txtFX.ForeColor = Color.Black
@@ -884,7 +884,7 @@ Partial Public Class frmMain
                 serWrite("PR AV" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                strAV = SendToScript(serRead(), "PR AV", False)
+                strAV = StripPrompt(serRead(), "PR AV", False)
                 ' AV is shown as its first hex digit, a dot, then its last hex digit. For example,
                 ' 18 (hex 12) shows "1.2" and 171 (hex AB) shows "A.B". A three-digit hex value
                 ' loses its middle digit.
@@ -894,7 +894,7 @@ Partial Public Class frmMain
                 serWrite("PR BV" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                strBV = SendToScript(serRead(), "PR BV", False)
+                strBV = StripPrompt(serRead(), "PR BV", False)
                 txtBV.Text = strBV
                 '------------------------------------------------------------------------------------ FT
                 serWrite("FT=0" & Chr(iMsgTerm))
@@ -932,7 +932,7 @@ Partial Public Class frmMain
                 serWrite("PR PW" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                strPW = SendToScript(serRead(), "PR PW", False)
+                strPW = StripPrompt(serRead(), "PR PW", False)
                 BuildPWMset(strPW)
                 txtMSKft.Text = iPW1.ToString
                 txtPERft.Text = iPW2.ToString
@@ -951,7 +951,7 @@ Partial Public Class frmMain
                 serWrite("PR R1" & Chr(iMsgTerm))
                 wait = 150
                 msDelay(wait)
-                strOPT = SendToScript(serRead(), "PR R1", False)
+                strOPT = StripPrompt(serRead(), "PR R1", False)
                 ' BuildOptionSet fills iOPT1 to iOPT3 from the R1 reply.
                 BuildOptionSet(strOPT)
                 txtOpt1.Text = iOPT1.ToString
@@ -971,7 +971,7 @@ Partial Public Class frmMain
             serWrite("PR ER" & Chr(iMsgTerm))
             wait = 150
             msDelay(wait)
-            txtER.Text = SendToScript(serRead(), "PR ER", False)
+            txtER.Text = StripPrompt(serRead(), "PR ER", False)
             '--------------------------------------------------------------------
             If Val(txtER.Text) <> 0 Then
                 fraError.Visible = True

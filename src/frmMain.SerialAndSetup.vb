@@ -13,15 +13,15 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(cmdSet, "Click to set and save changes made. " & "(Blue forecolor)")
     End Sub
 
-    ' Method allows sending of message strings to sampling scripts without %, >, "/r" or checksums.
+    ' Returns the reply without line feeds, "?", carriage returns, ">" or checksums.
     ' the method accepts receive messages that contain a multiple prompt string with multiple message embedded and parses the message by iterating through the message and stripping out the prompt and leaving only the message.
-    Function SendToScript(ByRef Msg As String, Optional ByRef strPrStam As String = "PR VR", Optional ByRef blnEM3notKnown As Boolean = False) As String
+    Function StripPrompt(ByRef Msg As String, Optional ByRef strPrStam As String = "PR VR", Optional ByRef blnEM3notKnown As Boolean = False) As String
         Dim sl As String = ""
         Dim strOut As String
-        strSend2ScptDbg = ""
+        strLastReply = ""
 
         Try
-            strSend2ScptDbg = Msg
+            strLastReply = Msg
             ' strip line feeds
             Dim Index As Int16 = 0
             Do
@@ -142,11 +142,11 @@ Partial Public Class frmMain
     Function serRead() As String
         ' In checksum mode the reply is read through wCK_Byte instead of ReadExisting. Any
         ' exception yields "".
-        Dim cjc As New wCK_Byte
+        Dim ckBytes As New wCK_Byte
         Dim rtrnValue As String = ""
         Try
             If blnCKenb = True Then
-                rtrnValue = cjc.SetE()
+                rtrnValue = ckBytes.ReadBytes()
             Else
                 rtrnValue = SerialPort1.ReadExisting()
             End If
@@ -162,7 +162,7 @@ Partial Public Class frmMain
     Sub serWrite(ByVal strWmsg As String)
         Dim strByte As String = ""
         Dim strCKsub As String = ""
-        Dim cjc As New wCK_Byte
+        Dim ckBytes As New wCK_Byte
         strCkSumVal = ""
 
         Try
@@ -178,10 +178,10 @@ Partial Public Class frmMain
                 If blnParty Then strCKsub = strDN & strCKsub
                 strCkSumVal = CaclCHK_SUM(strCKsub, 128).ToString
 
-                cjc.SetE(strCKsub, CInt(strCkSumVal), CInt(strByte))
+                ckBytes.SetBytes(strCKsub, CInt(strCkSumVal), CInt(strByte))
 
                 ' Writes the body plus two more bytes from the wCK_Byte buffer.
-                SerialPort1.Write(cjc.bVal, 0, Len(strCKsub) + 2)
+                SerialPort1.Write(ckBytes.bVal, 0, Len(strCKsub) + 2)
                 msDelay(200)
             Else
                 If blnParty Then strWmsg = strDN & strWmsg
@@ -198,7 +198,7 @@ Partial Public Class frmMain
         Dim blnFirmREV As Boolean
         Dim blnIsCompatible As Boolean
         Dim e As System.EventArgs
-        Dim strFileNameOpEn As String = ""
+        Dim strModeName As String = ""
         Dim strHex As String = ""
         Dim strTemp As String = ""
 
@@ -212,26 +212,26 @@ Partial Public Class frmMain
         If blnIsUser = False Then
             Select Case True
                 Case radASMapp.Checked
-                    strFileNameOpEn = "'Velocity Mode'"
+                    strModeName = "'Velocity Mode'"
                     strAppName = strASMappname
                 Case radASTapp.Checked
-                    strFileNameOpEn = "'Torque Mode'"
+                    strModeName = "'Torque Mode'"
                     strAppName = strASTappname
                 Case radASOapp.Checked
-                    strFileNameOpEn = "'Oscillator Mode'"
+                    strModeName = "'Oscillator Mode'"
                     strAppName = strASOappname
                 Case radCFGapp.Checked
-                    strFileNameOpEn = "'Configuration Mode'"
+                    strModeName = "'Configuration Mode'"
                     strAppName = strCFGappname
                 Case radASVapp.Checked
-                    strFileNameOpEn = "'Velocity Mode'"
+                    strModeName = "'Velocity Mode'"
                     strAppName = strASVappname
                 Case Else
                     MsgBox("Nothing selected.", MsgBoxStyle.Critical, "Error")
                     Exit Sub
             End Select
         Else
-            strFileNameOpEn = "'User Selected Application'"
+            strModeName = "'User Selected Application'"
             strAppName = strUSERappname
 
             fNum = FreeFile()
@@ -326,7 +326,7 @@ Partial Public Class frmMain
             fraAppSelect.Enabled = False
             lblMsgs.Text = ""
 
-            lblDLstatus.Text = "Status: Downloading " & strFileNameOpEn & " Application"
+            lblDLstatus.Text = "Status: Downloading " & strModeName & " Application"
             lblDLstatus.Refresh()
 
             ' Drains stale bytes so the next read holds only the reply to the next command.
@@ -337,7 +337,7 @@ Partial Public Class frmMain
             ' they are reset below.
             serWrite("ug 2956102" & Chr(iMsgTerm)) 'clear out application register. 
             msDelay(150)
-            Garbage = SendToScript(serRead(), "ug 2956102")
+            Garbage = StripPrompt(serRead(), "ug 2956102")
 
             ' From here on messages are plain text with a CR terminator at 19200 baud. The port
             ' has to be reopened for the new baud rate to take effect.
@@ -350,7 +350,7 @@ Partial Public Class frmMain
             'reset to autoDetect' get dip switch value and check power of ASIC
             serWrite(":IMSInc" & vbCr)
             msDelay(150)
-            Garbage = SendToScript(serRead(), ":IMSInc")
+            Garbage = StripPrompt(serRead(), ":IMSInc")
             If Len(Garbage) > 0 Then
                 ' Builds two hex digits for each of the first, second and last characters. A reply
                 ' of "AB" gives "4142". A reply longer than three characters skips the middle.
@@ -366,7 +366,7 @@ Partial Public Class frmMain
 
             serWrite("::e" & vbCr)
             msDelay(250)
-            Garbage = SendToScript(serRead(), ":e")
+            Garbage = StripPrompt(serRead(), ":e")
             If Len(Garbage) > 0 Then
                 strTemp = Strings.Right("00" & Hex(Asc(Strings.Left((Garbage), 1))), 2)
             End If
@@ -652,7 +652,7 @@ Partial Public Class frmMain
         parParity = IO.Ports.Parity.None
         iDataBits = 8
         stpStopBits = My.Settings.StopBits
-        ' Received bytes are decoded as UTF-8. SendToScript and the hex conversion in
+        ' Received bytes are decoded as UTF-8. StripPrompt and the hex conversion in
         ' SetApplication work on those decoded characters.
         encEncoding = System.Text.Encoding.UTF8
         lngPortTimeOut = 1000

@@ -22,7 +22,7 @@ Partial Public Class frmMain
             msDelay(50)
             serWrite("PR ER" & Chr(iMsgTerm))
             msDelay(150)
-            txtER.Text = SendToScript(serRead(), "PR ER", False)
+            txtER.Text = StripPrompt(serRead(), "PR ER", False)
             If Val(txtER.Text) <> 0 Then
                 fraError.Visible = True
                 mnuFaultFrame.Checked = True
@@ -725,7 +725,7 @@ Partial Public Class frmMain
             ' txtER and opens the fault frame.
             serWrite("PR ER" & Chr(iMsgTerm))
             msDelay(150)
-            txtER.Text = SendToScript(serRead(), "PR ER", False)
+            txtER.Text = StripPrompt(serRead(), "PR ER", False)
             If Val(txtER.Text) <> 0 Then
                 fraError.Visible = True
                 mnuFaultFrame.Checked = True

@@ -116,7 +116,7 @@ Public Module modAccuStep
     Public strPN, strPNnew, strPNprev As String
     Public strPW, strPWnew, strPWprev As String, strPWdef As String = ""
     Public strSN, strSNnew, strSNprev As String
-    Public strSend2ScptDbg As String
+    Public strLastReply As String
     Public strUSERappname As String
     Public u16CT, u16CTnew, u16CTprev As UShort, u16CTdef As UShort = 200
     Public u16LT, u16LTnew, u16LTprev As UShort, u16LTdef As UShort = 200
@@ -162,7 +162,7 @@ Public Class wCK_Byte
     Public bVal() As Byte
 
     ' Body bytes, then the checksum byte, then the terminator byte.
-    Public Sub SetE(ByVal strBody As String, ByVal iCheckSum As Integer, ByVal iTerm As Integer)
+    Public Sub SetBytes(ByVal strBody As String, ByVal iCheckSum As Integer, ByVal iTerm As Integer)
         ReDim bVal(Len(strBody) + 1)
         For iCNTR As Integer = 0 To Len(strBody) - 1
             bVal(iCNTR) = Asc(strBody.Chars(iCNTR))
@@ -172,7 +172,7 @@ Public Class wCK_Byte
     End Sub
 
     ' Every byte waiting on the port, one Chr per byte, so bytes above 127 survive.
-    Public Function SetE() As String
+    Public Function ReadBytes() As String
         Dim bIn(frmMain.SerialPort1.BytesToRead - 1) As Byte
         frmMain.SerialPort1.Read(bIn, 0, bIn.Length)
         Dim strIn As New Text.StringBuilder

@@ -272,7 +272,7 @@ Public Class SetTests
         ' The checksum brings the sum of the body's codes to a multiple of 128 and has bit 7 set.
         Assert.Equal(iCheckSum, CaclCHK_SUM(strBody, 128))
         Dim frame As New wCK_Byte
-        frame.SetE(strBody, iCheckSum, iTerm)
+        frame.SetBytes(strBody, iCheckSum, iTerm)
         Assert.Equal(strBody.Select(Function(c) CByte(AscW(c))).Concat({CByte(iCheckSum), CByte(iTerm)}), frame.bVal)
     End Sub
 
