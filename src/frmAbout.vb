@@ -9,7 +9,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub frmAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim strTmp = My.Application.Info.ProductName.ToString
+        Dim strTmp = My.Application.Info.ProductName
 
         ' Replace the default whole-text link, which has no LinkData, with one carrying the URL;
         ' llblURL_LinkClicked calls ToString on LinkData and would fail on Nothing.
@@ -20,9 +20,9 @@ Public Class frmAbout
         lblName2.Text = strTmp
         lblName3.Text = strTmp
         lblName4.Text = strTmp
-        lblDesc.Text = My.Application.Info.Description.ToString
+        lblDesc.Text = My.Application.Info.Description
         lblVersion.Text = "Assembly Version: " & My.Application.Info.Version.ToString
-        lblCopyright.Text = My.Application.Info.Copyright.ToString
+        lblCopyright.Text = My.Application.Info.Copyright
         lblAppVers.Text = strASTappname & vbCrLf & strASOappname & vbCrLf & strASMappname & vbCrLf & strCFGappname & vbCrLf & strASVappname
         lblCurDir.Text = "Location: " & strInstDir
         ' The tooltip shows the full path when the label runs past the tab edge.
@@ -42,8 +42,7 @@ Public Class frmAbout
 
     Private Sub llblURL_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblURL.LinkClicked
 
-        Dim sInfo As New ProcessStartInfo(e.Link.LinkData.ToString)
-        Process.Start(sInfo)
+        Process.Start(New ProcessStartInfo(e.Link.LinkData.ToString))
     End Sub
 
     Private Sub llblEmail_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llblEmail.LinkClicked

@@ -40,7 +40,6 @@ Partial Public Class frmMain
         frmPreferences.ShowDialog(Me)
     End Sub
     Private Sub cmdSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSet.Click
-        Dim intDelay As Integer
         ' Every command path is disabled while settings are written. This method re-enables them
         ' only when no recall follows.
         cmdRecall.Enabled = False
@@ -54,8 +53,7 @@ Partial Public Class frmMain
             ' The command is sent only when the menu option is unchecked. The 1000 ms wait gives
             ' the device time before anything else is sent.
             serWrite("S" & Chr(iMsgTerm))
-            intDelay = 1000
-            msDelay(intDelay)
+            msDelay(1000)
         End If
         radRestoPrev.Enabled = True
         ' With recall-on-set the device is read back immediately. Otherwise the reply is drained
@@ -66,8 +64,7 @@ Partial Public Class frmMain
             ' Whatever the device sent back is read and discarded, so it does not mix with the
             ' next reply.
             Garbage = serRead()
-            intDelay = 50
-            msDelay(intDelay)
+            msDelay(50)
             lblDLstatus.Text = "Status: Ready"
             cmdRecall.Enabled = True
             cmdSet.Enabled = True
@@ -388,7 +385,7 @@ Partial Public Class frmMain
             ToolTip1.SetToolTip(txtSS, "               Torque Speed" & vbCrLf & _
                 " 'Maximum system reaction time'." & vbCrLf & _
                 "            <Clock step width>" & vbCrLf & _
-                "                " & Format((1 / ((nupdnSS.Value * 50 + 100) * 0.000000001) / 1000 / 2), "0.000") & "kHz" & vbCrLf & _
+                "                " & Format(1 / ((nupdnSS.Value * 50 + 100) * 0.000000001) / 1000 / 2, "0.000") & "kHz" & vbCrLf & _
                 "              <Max. freq.>" _
                 )
             txtCB.Enabled = False
@@ -502,7 +499,7 @@ Partial Public Class frmMain
             ToolTip1.SetToolTip(txtSS, "               System Speed" & vbCrLf & _
                 " 'Maximum system reaction time'." & vbCrLf & _
                 "            <Clock step width>" & vbCrLf & _
-                "                " & Format((1 / ((nupdnSS.Value * 50 + 100) * 0.000000001) / 1000 / 2), "0.000") & "kHz" & vbCrLf & _
+                "                " & Format(1 / ((nupdnSS.Value * 50 + 100) * 0.000000001) / 1000 / 2, "0.000") & "kHz" & vbCrLf & _
                 "              <Max. freq.>" _
                 )
             txtCB.Enabled = True
@@ -662,8 +659,7 @@ Partial Public Class frmMain
         MsgBox("No drive answered on any port at any baud rate.", MsgBoxStyle.Exclamation, "Find my com settings")
     End Sub
     Private Sub mnuComTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuComTests.Click
-        Dim strApp As String = DetectApp(True)
-        MsgBox("Application: " & strApp & vbCrLf & "Version: " & strCurAppVer & vbCrLf & "Reply: " & strLastReply, _
+        MsgBox("Application: " & DetectApp(True) & vbCrLf & "Version: " & strCurAppVer & vbCrLf & "Reply: " & strLastReply, _
             MsgBoxStyle.Information, "Communication Tests")
     End Sub
     Private Sub tUsageTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tUsageTimer.Tick

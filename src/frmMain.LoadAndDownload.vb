@@ -69,9 +69,6 @@ Partial Public Class frmMain
         Dim strRE2 As String
         Dim strRLC As String
 
-        Dim strCurDir As String
-        strCurDir = CurDir()
-
         Dim iFileLinesNum As Integer
         Dim strResults As String
         Dim strData As String

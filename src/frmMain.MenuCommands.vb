@@ -20,17 +20,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdSC0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSC0.Click
-        Dim intDelay As Integer
         serWrite("SC=0" & Chr(iMsgTerm))
-        intDelay = 150
-        msDelay(intDelay)
+        msDelay(150)
     End Sub
 
     Private Sub cmdSC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSC1.Click
-        Dim intDelay As Integer
         serWrite("SC=1" & Chr(iMsgTerm))
-        intDelay = 150
-        msDelay(intDelay)
+        msDelay(150)
     End Sub
 
     Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click

@@ -411,7 +411,7 @@ Partial Public Class frmMain
                 serWrite("MU=" & strMUprev & Chr(iMsgTerm))
                 msDelay(150)
                 txtMU.ForeColor = VerifyWrite("MU=", blnOnlyOnce)
-                txtDefaults.Text = txtDefaults.Text & "MU=" & Format(strMUprev, "") & vbCrLf
+                txtDefaults.Text = txtDefaults.Text & "MU=" & strMUprev & vbCrLf
             End If
 
             'Multiplier feedback divider
@@ -523,7 +523,7 @@ Partial Public Class frmMain
                     serWrite("PW=" & strPWprev & Chr(iMsgTerm))
                     msDelay(150)
                     fraPW.ForeColor = VerifyWrite("PW=", blnOnlyOnce)
-                    txtDefaults.Text = txtDefaults.Text & "PW=" & Format(strPWprev, "") & vbCrLf
+                    txtDefaults.Text = txtDefaults.Text & "PW=" & strPWprev & vbCrLf
                 End If
             End If
 
@@ -546,7 +546,7 @@ Partial Public Class frmMain
                     serWrite("R1=" & strOPTprev & Chr(iMsgTerm))
                     msDelay(150)
                     fraOptionSet.ForeColor = VerifyWrite("R1=", blnOnlyOnce)
-                    txtDefaults.Text = txtDefaults.Text & "Option set=" & Format(strOPTprev, "") & vbCrLf
+                    txtDefaults.Text = txtDefaults.Text & "Option set=" & strOPTprev & vbCrLf
                 End If
 
                 'EL End-of-leg subroutine
@@ -576,7 +576,7 @@ Partial Public Class frmMain
                     serWrite("PN=" & Chr(&H22) & strPNprev & Chr(&H22) & Chr(iMsgTerm))
                     msDelay(150)
                     fraPNft.ForeColor = VerifyWrite("PN=", blnOnlyOnce)
-                    txtDefaults.Text = txtDefaults.Text & "PN=" & Format(strPNprev, "") & vbCrLf
+                    txtDefaults.Text = txtDefaults.Text & "PN=" & strPNprev & vbCrLf
                 End If
 
                 'SN Serial numbers
@@ -590,7 +590,7 @@ Partial Public Class frmMain
                     serWrite("SN=" & Chr(&H22) & strSNprev & Chr(&H22) & Chr(iMsgTerm))
                     msDelay(150)
                     fraSNft.ForeColor = VerifyWrite("SN=", blnOnlyOnce)
-                    txtDefaults.Text = txtDefaults.Text & "SN=" & Format(strSNprev, "") & vbCrLf
+                    txtDefaults.Text = txtDefaults.Text & "SN=" & strSNprev & vbCrLf
                 End If
 
                 'Password
@@ -604,7 +604,7 @@ Partial Public Class frmMain
                     serWrite("PW=" & strPWprev & Chr(iMsgTerm))
                     msDelay(150)
                     fraPWMft.ForeColor = VerifyWrite("PW=", blnOnlyOnce)
-                    txtDefaults.Text = txtDefaults.Text & "PW=" & Format(strPWprev, "") & vbCrLf
+                    txtDefaults.Text = txtDefaults.Text & "PW=" & strPWprev & vbCrLf
                 End If
 
                 serWrite("FT=0" & Chr(iMsgTerm))

@@ -26,9 +26,8 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------
             txtDefaults.Text = ""
             '------------------------------------------------------------------------------------
-            Dim sAppPresent As String = DetectApp(True)
             '------------------------------------------------------------------------------------
-            Select Case sAppPresent
+            Select Case DetectApp(True)
                 Case "ASM"
                     radASMapp.Checked = True
                 Case "AST"
@@ -40,8 +39,6 @@ Partial Public Class frmMain
                 Case Else
                     radCFGapp.Checked = True
             End Select
-            '------------------------------------------------------------------------------------
-            Dim strVerDisplay As String = Microsoft.VisualBasic.Left(strCurAppVer, 1) + " * " + Val(Microsoft.VisualBasic.Right(strCurAppVer, 2)).ToString
             '------------------------------------------------------------------------------------
 
             If ((Microsoft.VisualBasic.Left(strCurAppVer, 1) = "1" And (Val(Microsoft.VisualBasic.Right(strCurAppVer, 2)) <= 0)) Or
@@ -108,14 +105,12 @@ Partial Public Class frmMain
                 End If
             End If
             '------------------------------------------------------------------------------------
-            Dim wait As Integer
             ' PW is read here only for CFG outside factory mode. Factory mode reads it later under
             ' FT=2 into the factory fields.
             If radCFGapp.Checked And Not blnFactory Then
                 '------------------------------------------------------------------------------------- PW
                 serWrite("PR PW" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 strPW = StripPrompt(serRead(), "PR PW", blnParty)
 
                 ' A PW reply shorter than 7 characters is handled as no PWM set. The PWM frame is
@@ -124,8 +119,7 @@ Partial Public Class frmMain
                     fraPW.Enabled = False
                     tabMain.TabPages.Remove(tpgMotor)
                     serWrite("ER=0" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                 Else
                     fraPW.Enabled = True
                     txtEL.Enabled = True
@@ -149,12 +143,10 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------
             Garbage = serRead()
-            wait = 50
-            msDelay(wait)
+            msDelay(50)
             '------------------------------------------------------------------------------------ EM
             serWrite("PR EM" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             fraEM.ForeColor = Color.Black
             ' Only replies "0" to "4" are accepted, each indexing strEMarray directly. Anything
             ' else turns the text red and leaves iEM and the spinner at their previous values.
@@ -190,8 +182,7 @@ Partial Public Class frmMain
 
             '------------------------------------------------------------------------------------ BD
             serWrite("PR BD" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             ' Reply codes map to positions 1 to 5 of strBDarray and nupdnBD; position 0 is never
             ' set here. An unknown code only turns the text red.
             Select Case StripPrompt(serRead(), "PR BD", blnParty)
@@ -226,8 +217,7 @@ Partial Public Class frmMain
 
             '------------------------------------------------------------------------------------ DN
             serWrite("PR DN" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             txtDN.ForeColor = Color.Black
             Dim sDN As String = StripPrompt(serRead(), "PR DN", blnParty)
 
@@ -251,22 +241,19 @@ Partial Public Class frmMain
             strDN = txtDN.Text
             '------------------------------------------------------------------------------------ PN
             serWrite("PR PN" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             txtPartNo.ForeColor = Color.Black
             txtPartNo.Text = StripPrompt(serRead(), "PR PN", False)
             strPN = txtPartNo.Text
             '------------------------------------------------------------------------------------ SN
             serWrite("PR SN" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             txtSerNo.ForeColor = Color.Black
             txtSerNo.Text = StripPrompt(serRead(), "PR SN", False)
             strSN = txtSerNo.Text
             '------------------------------------------------------------------------------------ PY
             serWrite("PR PY" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iPY = CInt(StripPrompt(serRead(), "PR PY", False))
 
             ' Values other than 0 and 1 clear both radios and mark the frame red. The same pattern
@@ -282,8 +269,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ QD
             serWrite("PR QD" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iQD = CInt(StripPrompt(serRead(), "PR QD", False))
 
             If iQD = 0 Then
@@ -297,8 +283,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ CE
             serWrite("PR CE" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iCE = CInt(StripPrompt(serRead(), "PR CE", False))
 
             If iCE = 0 Then
@@ -315,8 +300,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ CK
             serWrite("PR CK" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iCK = CInt(StripPrompt(serRead(), "PR CK", False))
 
             If iCK = 0 Then
@@ -339,8 +323,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ DG
             serWrite("PR DG" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iDG = CInt(StripPrompt(serRead(), "PR DG", False))
 
             ' DG is inverted compared with PY and QD: 0 selects the enable radio and 1 selects the
@@ -357,8 +340,7 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------- ES
             If radASVapp.Checked Then
                 serWrite("PR ES" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iES = CInt(StripPrompt(serRead(), "PR ES", False))
 
                 If iES = 0 Then
@@ -383,8 +365,7 @@ Partial Public Class frmMain
             ' RC and HC are skipped on AST, and HT is skipped on both AST and CFG.
             If Not radASTapp.Checked Then
                 serWrite("PR RC" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iRC = CInt(StripPrompt(serRead(), "PR RC", False))
                 ' Passing through Maximum makes the next assignment a change, so ValueChanged
                 ' fires even when the drive reports the value already shown, unless that value is
@@ -396,8 +377,7 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------ HC
             If Not radASTapp.Checked Then
                 serWrite("PR HC" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iHC = CInt(StripPrompt(serRead(), "PR HC", False))
                 nupdnHC.Value = nupdnHC.Maximum
                 nupdnHC.Value = iHC
@@ -406,8 +386,7 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------ HT
             If Not radCFGapp.Checked AndAlso Not radASTapp.Checked Then
                 serWrite("PR HT" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intHT = StripPrompt(serRead(), "PR HT", False)
                 nupdnHT.Value = nupdnHT.Maximum
                 nupdnHT.Value = intHT
@@ -415,8 +394,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ MS
             serWrite("PR MS" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iMSEL = CInt(StripPrompt(serRead(), "PR MS", False))
             ' MSELlookUPtbl converts the raw MS value to a spinner position. Positions above 19
             ' are reported as "Error"; only the upper bound is checked.
@@ -432,8 +410,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ DE
             serWrite("PR DE" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iDE = CInt(StripPrompt(serRead(), "PR DE", False))
             ' Bit 0 of DE selects the enable radio and bit 1 sets the text. For example, DE = 3
             ' gives the enable radio and "Enabled", while DE = 2 gives the disable radio and
@@ -450,83 +427,73 @@ Partial Public Class frmMain
             ' MAXPOWER is set to 2 only around this Dec2Bin call and set back to 8 immediately
             ' after.
             MAXPOWER = 2
-            fraDE.Text = "Drive Enable State  - (" & Format$(Dec2Bin(iDE)) & ")"
+            fraDE.Text = "Drive Enable State  - (" & Dec2Bin(iDE) & ")"
             MAXPOWER = 8
             '------------------------------------------------------------------------------------ A
             ssbProgBar.Value = 50
             ' The motion group (A, D, MT, VI, VM, V, MV, VC) is read only for ASO and ASV.
             If radASOapp.Checked Or radASVapp.Checked Then
                 serWrite("PR A" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intA = StripPrompt(serRead(), "PR A", False)
                 nupdnA.Value = nupdnA.Maximum
                 nupdnA.Value = intA
                 txtA.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ D
                 serWrite("PR D" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intD = StripPrompt(serRead(), "PR D", False)
                 nupdnD.Value = nupdnD.Maximum
                 nupdnD.Value = intD
                 txtD.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ MT
                 serWrite("PR MT" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 u16MT = CInt(StripPrompt(serRead(), "PR MT", False))
                 nupdnMT.Value = nupdnMT.Maximum
                 nupdnMT.Value = u16MT
                 txtMT.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ VI
                 serWrite("PR VI" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intVI = StripPrompt(serRead(), "PR VI", False)
                 nupdnVI.Value = nupdnVI.Maximum
                 nupdnVI.Value = intVI
                 txtVI.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ VM
                 serWrite("PR VM" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intVM = StripPrompt(serRead(), "PR VM", False)
                 nupdnVM.Value = nupdnVM.Maximum
                 nupdnVM.Value = intVM
                 txtVM.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ V
                 serWrite("PR V" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intV = StripPrompt(serRead(), "PR V", False)
                 txtV.Text = intV.ToString
                 '------------------------------------------------------------------------------------ MV
                 serWrite("PR MV" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iMV = CInt(StripPrompt(serRead(), "PR MV", False))
                 txtMV.Text = iMV.ToString
                 '------------------------------------------------------------------------------------ VC
                 serWrite("PR VC" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iVC = CInt(StripPrompt(serRead(), "PR VC", False))
                 txtVC.Text = iVC.ToString
                 '------------------------------------------------------------------------------------
             End If
             '------------------------------------------------------------------------------------ FE
             serWrite("PR FE" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iFE = CInt(StripPrompt(serRead(), "PR FE", False))
             nupdnFE.Value = nupdnFE.Maximum
             nupdnFE.Value = iFE
             txtFE.ForeColor = Color.Black
             '------------------------------------------------------------------------------------ FM
             serWrite("PR FM" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iFM = CInt(StripPrompt(serRead(), "PR FM", False))
             ' Unlike most spinners, FM is set directly without passing through Maximum, so an
             ' unchanged value raises no ValueChanged.
@@ -535,15 +502,13 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------ CM/CI
             If radASMapp.Checked Then
                 serWrite("PR CM" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iCM = CInt(StripPrompt(serRead(), "PR CM", False))
                 nupdnCM.Value = iCM
                 txtCM.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("PR CI" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iCI = CInt(StripPrompt(serRead(), "PR CI", False))
                 ' Each checkbox Tag serves as its bit mask in CI; a nonzero AND result checks the
                 ' box. For example, CI = 3 with Tag 2 gives True.
@@ -553,22 +518,19 @@ Partial Public Class frmMain
                 '------------------------------------------------------------------------------------ ID/DD/SD
             ElseIf radASOapp.Checked Or radASTapp.Checked Or radASVapp.Checked Then
                 serWrite("PR ID" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iID = CInt(StripPrompt(serRead(), "PR ID", False))
                 nupdnID.Value = iID
                 txtID.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("PR DD" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iDD = CInt(StripPrompt(serRead(), "PR DD", False))
                 nupdnDD.Value = iDD
                 txtDD.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("PR SD" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iSD = CInt(StripPrompt(serRead(), "PR SD", False))
                 nupdnSD.Value = iSD
                 txtSD.ForeColor = Color.Black
@@ -579,16 +541,14 @@ Partial Public Class frmMain
                 ' branch below.
                 If blnCWvalid Then
                     serWrite("PR CW" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     iCW = CInt(StripPrompt(serRead(), "PR CW", False))
                     nupdnCW.Value = iCW
                     txtCW.ForeColor = Color.Black
                 End If
                 '------------------------------------------------------------------------------------ IT
                 serWrite("PR IT" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 txtIT.Text = StripPrompt(serRead(), "PR IT", False)
                 ' A nonzero IT shows the fault frame and ticks its menu item. ER does the same at
                 ' the end of the read.
@@ -599,8 +559,7 @@ Partial Public Class frmMain
             End If
             '------------------------------------------------------------------------------------ AO
             serWrite("PR AO" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iAttOutval = StripPrompt(serRead(), "PR AO", False)
             fraAO.Text = "Attention Output  (" & Format$(iAttOutval) & ")"
 
@@ -617,8 +576,7 @@ Partial Public Class frmMain
                (((Microsoft.VisualBasic.Left(strCurAppVer, 1) = "1" And (Val(Microsoft.VisualBasic.Right(strCurAppVer, 2)) >= 3)) Or
                 (Microsoft.VisualBasic.Left(strCurAppVer, 1) = "9" And (Val(Microsoft.VisualBasic.Right(strCurAppVer, 2)) >= 20))) And radASTapp.Checked) Then
                 serWrite("PR SP" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iSP = CInt(StripPrompt(serRead(), "PR SP", False))
                 nupdnSP.Value = iSP
                 txtSP.ForeColor = Color.Black
@@ -626,15 +584,13 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------ AS
             ssbProgBar.Value = 75
             serWrite("PR AS" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iAS = CInt(StripPrompt(serRead(), "PR AS", False))
             nupdnAS.Value = iAS
             txtAS.ForeColor = Color.Black
             '------------------------------------------------------------------------------------ EL
             serWrite("PR EL" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iEL = CInt(StripPrompt(serRead(), "PR EL", False))
             ' EncLookUPtble converts the raw EL value to a spinner position, and positions above 8
             ' show "Error". iEL keeps the raw value, which factory mode displays.
@@ -651,16 +607,14 @@ Partial Public Class frmMain
             If Not radCFGapp.Checked Then
                 If Not blnCAduelArg Then
                     serWrite("PR CA" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     iCA = CInt(StripPrompt(serRead(), "PR CA", False))
                     nupdnCA.Value = nupdnCA.Maximum
                     nupdnCA.Value = iCA
                     txtCA.ForeColor = Color.Black
                 Else
                     serWrite("PR CA" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     Dim sCA As String = StripPrompt(serRead(), "PR CA", False)
                     ' In two-argument mode, only the first and last characters are used, so each
                     ' argument must be one digit. A reply of "2 4" gives 2 and 4; a one-character
@@ -676,46 +630,40 @@ Partial Public Class frmMain
                 End If
                 '------------------------------------------------------------------------------------ CC
                 serWrite("PR CC" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iCC = CInt(StripPrompt(serRead(), "PR CC", False))
                 nupdnCC.Value = nupdnCC.Maximum
                 nupdnCC.Value = iCC
                 txtCC.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ CT
                 serWrite("PR CT" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 u16CT = CInt(StripPrompt(serRead(), "PR CT", False))
                 nupdnCT.Value = nupdnCT.Maximum
                 nupdnCT.Value = u16CT
                 txtCT.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ CB
                 serWrite("PR CB" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iCB = CInt(StripPrompt(serRead(), "PR CB", False))
                 nupdnCB.Value = iCB
                 txtCB.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ LL
                 serWrite("PR LL" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intLL = StripPrompt(serRead(), "PR LL", False)
                 txtLL.Text = Format$(intLL)
                 txtLL.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ LD
                 serWrite("PR LD" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intLD = StripPrompt(serRead(), "PR LD", False)
                 nupdnLD.Value = nupdnLD.Maximum
                 nupdnLD.Value = intLD
                 txtLD.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ LG
                 serWrite("PR LG" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 intLG = StripPrompt(serRead(), "PR LG", False)
                 nupdnLG.Value = nupdnLG.Maximum
                 nupdnLG.Value = intLG
@@ -723,16 +671,14 @@ Partial Public Class frmMain
                 '------------------------------------------------------------------------------------ MU
                 If Not radASTapp.Checked Then
                     serWrite("PR MU" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     strMU = StripPrompt(serRead(), "PR MU", False)
                     nupdnMU.Value = CInt(strMU)
                     txtMU.ForeColor = Color.Black
                     chkMU.Enabled = False
                     '------------------------------------------------------------------------------------ MF
                     serWrite("PR MF" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     intMF = StripPrompt(serRead(), "PR MF", False)
                     nupdnMF.Value = nupdnMF.Maximum
                     nupdnMF.Value = intMF
@@ -740,8 +686,7 @@ Partial Public Class frmMain
                     If Not blnCWvalid Then
                         '------------------------------------------------------------------------------------ SS
                         serWrite("PR SS" & Chr(iMsgTerm))
-                        wait = 150
-                        msDelay(wait)
+                        msDelay(150)
                         iSS = CInt(StripPrompt(serRead(), "PR SS", False))
                         nupdnSS.Value = iSS
                         txtSS.ForeColor = Color.Black
@@ -750,23 +695,20 @@ Partial Public Class frmMain
                 Else : chkMU.Enabled = False
                     '------------------------------------------------------------------------------------ TQ
                     serWrite("PR TQ" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     iTQ = StripPrompt(serRead(), "PR TQ", False)
                     nupdnTQ.Value = nupdnTQ.Maximum
                     nupdnTQ.Value = CDec(iTQ)
                     txtTQ.ForeColor = Color.Black
                     '------------------------------------------------------------------------------------ T
                     serWrite("PR T" & Chr(iMsgTerm))
-                    wait = 150
-                    msDelay(wait)
+                    msDelay(150)
                     iT = StripPrompt(serRead(), "PR T", False)
                     txtT.Text = Format$(iT)
                     If Not blnCWvalid Then
                         '------------------------------------------------------------------------------------ TS
                         serWrite("PR TS" & Chr(iMsgTerm))
-                        wait = 150
-                        msDelay(wait)
+                        msDelay(150)
                         ' The TS value deliberately goes into iSS and nupdnSS, whose label was set
                         ' to "TS" above.
                         iSS = CInt(StripPrompt(serRead(), "PR TS", False))
@@ -777,23 +719,20 @@ Partial Public Class frmMain
                 End If
                 '------------------------------------------------------------------------------------ LT
                 serWrite("PR LT" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 u16LT = CInt(StripPrompt(serRead(), "PR LT", False))
                 nupdnLT.Value = nupdnLT.Maximum
                 nupdnLT.Value = u16LT
                 txtLT.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ LR
                 serWrite("PR LR" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iLR = CInt(StripPrompt(serRead(), "PR LR", False))
                 txtLR.Text = Format$(iLR)
             End If
             '------------------------------------------------------------------------------------ ST
             serWrite("PR ST" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             iST = CInt(StripPrompt(serRead(), "PR ST", False))
             ' BuildAccuStatus decodes the same ST value that is shown as a number in txtST.
             BuildAccuStatus(iST)
@@ -803,40 +742,35 @@ Partial Public Class frmMain
             ' The A* group (AF, AC, AD, AA, AM, AI) is read only for ASO and AST.
             If radASOapp.Checked Or radASTapp.Checked Then
                 serWrite("PR AF" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iAF = CInt(StripPrompt(serRead(), "PR AF", False))
                 nupdnAF.Value = nupdnAF.Maximum
                 nupdnAF.Value = iAF
                 txtAF.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ AC
                 serWrite("PR AC" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iAC = CInt(StripPrompt(serRead(), "PR AC", False))
                 nupdnAC.Value = nupdnAC.Maximum
                 nupdnAC.Value = iAC
                 txtAC.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ AD
                 serWrite("PR AD" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iAD = CInt(StripPrompt(serRead(), "PR AD", False))
                 nupdnAD.Value = nupdnAD.Maximum
                 nupdnAD.Value = iAD
                 txtAD.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ AA
                 serWrite("PR AA" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iAA = CInt(StripPrompt(serRead(), "PR AA", False))
                 nupdnAA.Value = nupdnAA.Maximum
                 nupdnAA.Value = iAA
                 txtAA.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ AM
                 serWrite("PR AM" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iAM = CInt(StripPrompt(serRead(), "PR AM", False))
 
                 Select Case iAM
@@ -856,8 +790,7 @@ Partial Public Class frmMain
                 End Select
                 '------------------------------------------------------------------------------------ AI
                 serWrite("PR AI" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iAI = CInt(StripPrompt(serRead(), "PR AI", False))
                 txtAI.Text = iAI.ToString
                 '------------------------------------------------------------------------------------
@@ -866,43 +799,36 @@ Partial Public Class frmMain
             '------------------------------------------------------------------------------------ FX
             If radCFGapp.Checked Then
                 serWrite("PR FX" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 iFX = CInt(StripPrompt(serRead(), "PR FX", False))
                 nupdnFX.Value = nupdnFX.Maximum
                 nupdnFX.Value = iFX
                 txtFX.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------ AV
                 serWrite("FT=51200" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 ' The replies to FT writes are read and discarded, so they are not taken as the
                 ' answer to the next query.
                 Garbage = serRead()
-                wait = 50
-                msDelay(wait)
+                msDelay(50)
                 serWrite("PR AV" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 strAV = StripPrompt(serRead(), "PR AV", False)
                 ' AV is shown as its first hex digit, a dot, then its last hex digit. For example,
                 ' 18 (hex 12) shows "1.2" and 171 (hex AB) shows "A.B". A three-digit hex value
                 ' loses its middle digit.
-                strAV = (Microsoft.VisualBasic.Left(Hex(CInt(strAV)), 1) & "." & Microsoft.VisualBasic.Right(Hex(CInt(strAV)), 1)).ToString
+                strAV = Microsoft.VisualBasic.Left(Hex(CInt(strAV)), 1) & "." & Microsoft.VisualBasic.Right(Hex(CInt(strAV)), 1)
                 txtAV.Text = strAV
                 '------------------------------------------------------------------------------------ BV
                 serWrite("PR BV" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 strBV = StripPrompt(serRead(), "PR BV", False)
                 txtBV.Text = strBV
                 '------------------------------------------------------------------------------------ FT
                 serWrite("FT=0" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 Garbage = serRead()
-                wait = 50
-                msDelay(wait)
+                msDelay(50)
                 '------------------------------------------------------------------------------------
                 ReadConfigInputs()
                 ReadConfigOutputs()
@@ -919,19 +845,15 @@ Partial Public Class frmMain
                 fraSNft.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("FT=51200" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 serWrite("FT=2" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 '------------------------------------------------------------------------------------
                 Garbage = serRead()
-                wait = 50
-                msDelay(wait)
+                msDelay(50)
                 '------------------------------------------------------------------------------------ FT=2 - Get PWM
                 serWrite("PR PW" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 strPW = StripPrompt(serRead(), "PR PW", False)
                 BuildPWMset(strPW)
                 txtMSKft.Text = iPW1.ToString
@@ -942,15 +864,12 @@ Partial Public Class frmMain
                 txtCTLft.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("FT=1" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 Garbage = serRead()
-                wait = 50
-                msDelay(wait)
+                msDelay(50)
                 '------------------------------------------------------------------------------------ FT=1 - Get Option Set
                 serWrite("PR R1" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 strOPT = StripPrompt(serRead(), "PR R1", False)
                 ' BuildOptionSet fills iOPT1 to iOPT3 from the R1 reply.
                 BuildOptionSet(strOPT)
@@ -961,16 +880,13 @@ Partial Public Class frmMain
                 fraOptionSet.ForeColor = Color.Black
                 '------------------------------------------------------------------------------------
                 serWrite("FT=0" & Chr(iMsgTerm))
-                wait = 150
-                msDelay(wait)
+                msDelay(150)
                 Garbage = serRead()
-                wait = 50
-                msDelay(wait)
+                msDelay(50)
             End If
             '------------------------------------------------------------------------------------ ER
             serWrite("PR ER" & Chr(iMsgTerm))
-            wait = 150
-            msDelay(wait)
+            msDelay(150)
             txtER.Text = StripPrompt(serRead(), "PR ER", False)
             '--------------------------------------------------------------------
             If Val(txtER.Text) <> 0 Then

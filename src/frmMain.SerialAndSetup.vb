@@ -126,7 +126,7 @@ Partial Public Class frmMain
             If blnCKenb = True Then
                 ' Drops the trailing checksum character. If nothing is left after Trim, the length
                 ' is -1, Left throws, and the result is "".
-                strTest = Strings.Left((strTest), Len(strTest) - 1)
+                strTest = Strings.Left(strTest, Len(strTest) - 1)
             End If
             strOut = strTest
         Catch
@@ -160,7 +160,6 @@ Partial Public Class frmMain
     ' Sub SerWrite 
     ' Function accepts the writing from the serial port.
     Sub serWrite(ByVal strWmsg As String)
-        Dim strByte As String = ""
         Dim strCKsub As String = ""
         Dim ckBytes As New wCK_Byte
         strCkSumVal = ""
@@ -172,13 +171,12 @@ Partial Public Class frmMain
                 ' checksum covers only the body, plus the device name in party mode. An empty
                 ' message makes Asc throw, so nothing is sent and strCkSumVal stays "".
                 iByte = Asc(Strings.Right(strWmsg, 1))
-                strByte = iByte.ToString
-                strCKsub = Strings.Left((strWmsg), Len(strWmsg) - 1)
+                strCKsub = Strings.Left(strWmsg, Len(strWmsg) - 1)
 
                 If blnParty Then strCKsub = strDN & strCKsub
                 strCkSumVal = CaclCHK_SUM(strCKsub, 128).ToString
 
-                ckBytes.SetBytes(strCKsub, CInt(strCkSumVal), CInt(strByte))
+                ckBytes.SetBytes(strCKsub, CInt(strCkSumVal), iByte)
 
                 ' Writes the body plus two more bytes from the wCK_Byte buffer.
                 SerialPort1.Write(ckBytes.bVal, 0, Len(strCKsub) + 2)
@@ -291,9 +289,7 @@ Partial Public Class frmMain
             ' Add new application firmware & ASIC version to incompatibility list here
             '--------------------------------------------------------------------------
 
-            Dim strLeft As String
-            strLeft = Strings.Left(strHex, 3)
-            Select Case strLeft
+            Select Case Strings.Left(strHex, 3)
                 Case "ASM"
                     ' The major version is compared as text ("10" or "90") and the minor version
                     ' numerically. A valid ASIC overrides both tests.
@@ -354,13 +350,13 @@ Partial Public Class frmMain
             If Len(Garbage) > 0 Then
                 ' Builds two hex digits for each of the first, second and last characters. A reply
                 ' of "AB" gives "4142". A reply longer than three characters skips the middle.
-                strTemp = Strings.Right("00" & Hex(Asc(Strings.Left((Garbage), 1))), 2)
+                strTemp = Strings.Right("00" & Hex(Asc(Strings.Left(Garbage, 1))), 2)
             End If
             If Len(Garbage) > 1 Then
                 strTemp = strTemp & Strings.Right("00" & Hex(Asc(Mid$(Garbage, 2, 1))), 2)
             End If
             If Len(Garbage) > 2 Then
-                strTemp = strTemp & Strings.Right("00" & Hex(Asc(Strings.Right((Garbage), 1))), 2)
+                strTemp = strTemp & Strings.Right("00" & Hex(Asc(Strings.Right(Garbage, 1))), 2)
             End If
             Garbage = strTemp
 
@@ -368,13 +364,13 @@ Partial Public Class frmMain
             msDelay(250)
             Garbage = StripPrompt(serRead(), ":e")
             If Len(Garbage) > 0 Then
-                strTemp = Strings.Right("00" & Hex(Asc(Strings.Left((Garbage), 1))), 2)
+                strTemp = Strings.Right("00" & Hex(Asc(Strings.Left(Garbage, 1))), 2)
             End If
             If Len(Garbage) > 1 Then
                 strTemp = strTemp & Strings.Right("00" & Hex(Asc(Mid$(Garbage, 2, 1))), 2)
             End If
             If Len(Garbage) > 2 Then
-                strTemp = strTemp & Strings.Right("00" & Hex(Asc(Strings.Right((Garbage), 1))), 2)
+                strTemp = strTemp & Strings.Right("00" & Hex(Asc(Strings.Right(Garbage, 1))), 2)
             End If
             Garbage = strTemp
 
@@ -440,7 +436,7 @@ Partial Public Class frmMain
                 .ReadBufferSize = 2 ^ 16 - 6
             End With
 
-            tsslblBaud.Text = Format(SerialPort1.PortName) & ":" & Format(SerialPort1.BaudRate)
+            tsslblBaud.Text = SerialPort1.PortName & ":" & Format(SerialPort1.BaudRate)
             SerialPort1.Open()
             tsslblComStat.Text = "Connected"
 
@@ -521,9 +517,9 @@ Partial Public Class frmMain
             ' An XML load sets only the variables. The controls are left as they are.
             If blnXMLload Then Exit Sub
 
-            nupdnEM.Value = CInt(iEM)
-            nupdnRC.Value = CInt(iRC)
-            nupdnHC.Value = CInt(iHC)
+            nupdnEM.Value = iEM
+            nupdnRC.Value = iRC
+            nupdnHC.Value = iHC
             nupdnHT.Value = intHT
             txtEM.ForeColor = Color.Black
             txtRC.ForeColor = Color.Black
@@ -555,19 +551,19 @@ Partial Public Class frmMain
             txtVI.ForeColor = Color.Black
 
             nupdnVM.Value = intVM
-            nupdnFE.Value = CInt(iFE)
-            nupdnFM.Value = CInt(iFM)
-            nupdnCM.Value = CInt(iCM)
+            nupdnFE.Value = iFE
+            nupdnFM.Value = iFM
+            nupdnCM.Value = iCM
             txtVM.ForeColor = Color.Black
             txtFE.ForeColor = Color.Black
             txtFM.ForeColor = Color.Black
             txtCM.ForeColor = Color.Black
 
-            nupdnID.Value = CInt(iID)
-            nupdnDD.Value = CInt(iDD)
-            nupdnSD.Value = CInt(iSD)
-            nupdnCW.Value = CInt(iCW)
-            nupdnSS.Value = CInt(iSS)
+            nupdnID.Value = iID
+            nupdnDD.Value = iDD
+            nupdnSD.Value = iSD
+            nupdnCW.Value = iCW
+            nupdnSS.Value = iSS
             txtSS.ForeColor = Color.Black
             txtID.ForeColor = Color.Black
             txtDD.ForeColor = Color.Black
@@ -577,17 +573,17 @@ Partial Public Class frmMain
             BuildAttnOut(intAO)
             fraAO.ForeColor = Color.Black
 
-            nupdnAS.Value = CInt(iAS)
+            nupdnAS.Value = iAS
             txtAS.ForeColor = Color.Black
 
             nupdnEL.Value = CInt(EncLookUPtble(iEL))
             txtEL.ForeColor = Color.Black
 
-            nupdnCA.Value = CInt(iCA)
-            nupdnCA2.Value = CInt(iCA2)
-            nupdnCC.Value = CInt(iCC)
+            nupdnCA.Value = iCA
+            nupdnCA2.Value = iCA2
+            nupdnCC.Value = iCC
             nupdnCT.Value = CInt(u16CT)
-            nupdnCB.Value = CInt(iCB)
+            nupdnCB.Value = iCB
             txtCA.ForeColor = Color.Black
             txtCC.ForeColor = Color.Black
             txtCT.ForeColor = Color.Black
@@ -604,17 +600,17 @@ Partial Public Class frmMain
 
             nupdnMF.Value = intMF
             nupdnLT.Value = CInt(u16LT)
-            nupdnAF.Value = CInt(iAF)
-            nupdnAC.Value = CInt(iAC)
+            nupdnAF.Value = iAF
+            nupdnAC.Value = iAC
 
             txtMF.ForeColor = Color.Black
             txtLT.ForeColor = Color.Black
             txtAF.ForeColor = Color.Black
             txtAC.ForeColor = Color.Black
 
-            nupdnAD.Value = CInt(iAD)
-            nupdnAA.Value = CInt(iAA)
-            nupdnFX.Value = CInt(iFX)
+            nupdnAD.Value = iAD
+            nupdnAA.Value = iAA
+            nupdnFX.Value = iFX
 
             txtAD.ForeColor = Color.Black
             txtAA.ForeColor = Color.Black
@@ -637,7 +633,7 @@ Partial Public Class frmMain
             fraES.ForeColor = Color.Black
 
             txtSP.ForeColor = Color.Black
-            nupdnSP.Value = CInt(iSP)
+            nupdnSP.Value = iSP
             txtSL.ForeColor = Color.Black
           
         Catch excptn As Exception

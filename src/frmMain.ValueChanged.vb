@@ -11,7 +11,6 @@ Partial Public Class frmMain
     ''' the status label and picture are left as they were.
     ''' </summary>
     Private Sub cboPort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPort.SelectedIndexChanged
-        Dim strScratch As String
         Try
             If SerialPort1.IsOpen Then
                 SerialPort1.Close()
@@ -21,8 +20,7 @@ Partial Public Class frmMain
                 tsslblPic.Image = Image2
             End If
         Catch ex As Exception
-            strScratch = ex.ToString
-            MsgBox(strScratch)
+            MsgBox(ex.ToString)
             Exit Sub
         End Try
     End Sub
@@ -595,22 +593,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdCF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCF.Click
-        Dim intDelay As Integer
-        ' Chr(iMsgTerm) appends the message terminator. msDelay then waits intDelay, 150, before
-        ' the click handler returns.
+        ' Chr(iMsgTerm) appends the message terminator. msDelay then waits 150 ms before the click
+        ' handler returns.
         serWrite("CF=1" & Chr(iMsgTerm))
-        intDelay = 150
-        msDelay(intDelay)
+        msDelay(150)
     End Sub
 
     Private Sub zzzDebug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zzzDebug.Click
-        Dim strTemp3 As String
-        Dim strTest As String
-
         ' Shows CaclCHK_SUM's result for TextBox1's text, with 128 passed through unchanged.
-        strTemp3 = CaclCHK_SUM(TextBox1.Text, 128)
-        strTest = "CHK SUM: " & strTemp3
-        MsgBox(strTest, MsgBoxStyle.Information, "DEBUG")
+        MsgBox("CHK SUM: " & CaclCHK_SUM(TextBox1.Text, 128), MsgBoxStyle.Information, "DEBUG")
 
     End Sub
     Private Sub radDEenb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radDEenb.CheckedChanged, radDEdis.CheckedChanged

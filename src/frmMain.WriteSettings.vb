@@ -125,7 +125,7 @@ Partial Public Class frmMain
             End If
             'DN
             If txtDN.ForeColor = Color.Blue Then
-                serWrite("DN=" & Format(strDNnew, "") & Chr(iMsgTerm))
+                serWrite("DN=" & strDNnew & Chr(iMsgTerm))
                 msDelay(150)
                 txtDN.ForeColor = VerifyWrite("DN=", blnAskifWrite2Device)
                 ' DN is the only field stored when the result equals clrVerifyCOL, not Black.
